@@ -1,0 +1,4 @@
+Partial Public Class DetectorHelp
+    Inherits System.Windows.Window
+
+End Class

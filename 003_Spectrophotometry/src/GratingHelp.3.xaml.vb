@@ -1,0 +1,4 @@
+Partial Public Class GratingHelp
+    Inherits System.Windows.Window
+
+End Class

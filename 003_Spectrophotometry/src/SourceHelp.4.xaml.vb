@@ -1,0 +1,6 @@
+Imports System.Windows
+
+Partial Public Class SourceHelp
+    Inherits Window
+
+End Class

@@ -1,0 +1,4 @@
+Partial Public Class SourceHelp
+    Inherits System.Windows.Window
+
+End Class

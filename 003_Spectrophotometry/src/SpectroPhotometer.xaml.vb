@@ -1,0 +1,5 @@
+Partial Public Class SpecHelp
+
+    Inherits Window
+
+End Class
