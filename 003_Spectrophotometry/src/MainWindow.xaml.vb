@@ -20,6 +20,33 @@ Partial Class MainWindow
         AddHandler Button2.Click, AddressOf Button2_Click
     End Sub
 
+    Private Sub Button1_Click(ByVal sender As Object, ByVal e As RoutedEventArgs)
+        Dim s As New spec
+        s.Scale = scale
+        AddToBench(s, "Spectrophotometer")
+    End Sub
+
+    Private Sub Button2_Click(ByVal sender As Object, ByVal e As RoutedEventArgs)
+        Dim c As New Cuvette
+        c.Scale = scale
+        c.MainCulture = MainCulture
+        AddToBench(c, "Cuvette")
+    End Sub
+
+    ''' <summary>
+    ''' Names the new element uniquely and slides it from the left into the next slot on the table.
+    ''' </summary>
+    Private Sub AddToBench(ByVal element As FrameworkElement, ByVal kind As String)
+        Counter += 1
+        sCounter = Counter
+        element.Name = kind & Counter
+        Canvas.SetLeft(element, -element.Width)
+        Canvas.SetTop(element, Canvas.GetTop(Table) - element.Height)
+        MainCanvas.Children.Add(element)
+        obj2 = element
+        MoveIn(element)
+    End Sub
+
     Private Sub MainWindow_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Input.KeyEventArgs) Handles Me.KeyDown
         If e.Key = Key.F4 Then
             ' Elements are removed only when their one-second animation completes, not inside this
@@ -66,7 +93,7 @@ Partial Class MainWindow
         MainCulture = System.Globalization.CultureInfo.CurrentCulture.ToString()
         ' Number parsing and formatting on this thread follow the UI language from here on; the
         ' previous culture name is kept in MainCulture.
-        Threading.Thread.CurrentThread.CurrentCulture = System.Globalization.CultureInfo.CurrentUICulture
+        System.Threading.Thread.CurrentThread.CurrentCulture = System.Globalization.CultureInfo.CurrentUICulture
         ' The Components folder must exist under the working directory, or GetFiles throws and
         ' loading stops.
         Dim cdir = Directory.GetCurrentDirectory & "\Components"

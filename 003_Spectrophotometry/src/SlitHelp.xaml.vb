@@ -136,6 +136,13 @@ Public Class SlitHelp
         HelpStages()
     End Sub
 
+    Private Sub SlitHelpCanvas1F1_MouseDown(sender As Object, e As MouseButtonEventArgs)
+        ' Drag start: MouseMove keeps this point of the popup under the cursor.
+        MousePosition = e.GetPosition(SlitHelpCanvas1F1.Child)
+        SlitHelpCanvas1F1.Child.CaptureMouse()
+        isDragging = True
+    End Sub
+
     Private Sub SlitHelpCanvas1F1_MouseMove(sender As Object, e As MouseEventArgs) Handles SlitHelpCanvas1F1.MouseMove
         If isDragging Then
             CurrentPosition = e.GetPosition(g1)

@@ -2,6 +2,7 @@ Imports System.Windows
 Imports System.Windows.Controls
 Imports System.Windows.Media
 
+Namespace SineWave
 ''' <summary>
 ''' Builds a sine-wave path from StartPoint toward EndPoint. Nothing is drawn until Draw or DrawRef
 ''' is called, and each call returns a new Shapes.Path.
@@ -365,3 +366,4 @@ Public Class Wave
     End Function
 
 End Class
+End Namespace
