@@ -196,6 +196,8 @@ Partial Public Class CuvetteControl
         If CuvetteProp.IsOpen = True Then Exit Sub
 
         isDragging = True
+        xx = Canvas.GetLeft(Me)
+        yy = Canvas.GetTop(Me)
 
         Me.MousePosition = e.GetPosition(sender)
 

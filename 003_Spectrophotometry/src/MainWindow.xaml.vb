@@ -64,7 +64,8 @@ Partial Class MainWindow
 
     Private Sub MoveOut(ByVal sender As Object)
         Dim disappearStoryboard As New Storyboard
-        AddHandler disappearStoryboard.Completed, AddressOf disappearStoryboard_Completed
+        ' The Completed handler gets the element as its sender, so each storyboard removes its own.
+        AddHandler disappearStoryboard.Completed, Sub(clock, args) disappearStoryboard_Completed(sender, args)
 
         Dim y As New DoubleAnimation
         ' 2600 is the table's width, so the element slides past the right end of the bench before
@@ -76,13 +77,12 @@ Partial Class MainWindow
         Storyboard.SetTargetProperty(y, New PropertyPath("(Canvas.Left)"))
         disappearStoryboard.Children.Add(y)
         disappearStoryboard.Begin()
-        ' The Completed handler removes whatever element is stored here when it fires.
         obj1 = sender
         Cursor = Cursors.Wait
     End Sub
 
     Private Sub disappearStoryboard_Completed(ByVal sender As Object, ByVal e As EventArgs)
-        MainCanvas.Children.Remove(obj1)
+        MainCanvas.Children.Remove(sender)
         Cursor = Cursors.Arrow
     End Sub
 

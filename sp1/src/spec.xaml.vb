@@ -67,7 +67,7 @@ Partial Public Class spec
     ''' <summary>Scans only with a sample seated, and in Double Beam with the reference too.</summary>
     Private Sub ScanButton_Click(sender As Object, e As RoutedEventArgs) Handles ScanButton.Click
         SpectrumLine.Points.Clear()
-        If Not SampleIn Then Exit Sub
+        If Not SampleIn OrElse String.IsNullOrEmpty(Component1) Then Exit Sub
         If SpectrophotometerType = "Double Beam" And Not ReferenceIn Then Exit Sub
         Dim points = Jcamp.Parse(File.ReadAllText(Path.Combine("Components", Component1 & ".jdx")))
         For Each p In Jcamp.ToScreen(points, Conc, Screen.ActualWidth, Screen.ActualHeight, MaxAbsorbance)
