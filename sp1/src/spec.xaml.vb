@@ -77,7 +77,7 @@ Partial Public Class spec
     End Sub
 
     ''' <summary>Dragged along the table; MainWindow keeps it on the table top.</summary>
-    Private Sub spec_MouseDown(sender As Object, e As MouseButtonEventArgs) Handles Me.MouseDown
+    Private Sub spec_MouseLeftButtonDown(sender As Object, e As MouseButtonEventArgs) Handles Me.MouseLeftButtonDown
         isDragging = True
         MousePosition = e.GetPosition(Me)
         CaptureMouse()

@@ -1,0 +1,74 @@
+Imports System.Text.RegularExpressions
+
+''' <summary>
+''' The help windows that keep their own Connect methods: their markup must give the ids that
+''' Connect expects, and their help files every section the window asks for.
+''' </summary>
+Public Class MarkupTests
+    Shared ReadOnly Root As String = FindRoot()
+    Shared ReadOnly Src As String = Path.Combine(Root, "003_Spectrophotometry", "src")
+
+    Private Shared Function FindRoot() As String
+        Dim dir = AppContext.BaseDirectory
+        While Not File.Exists(Path.Combine(dir, "Spectrophotometry.sln"))
+            dir = Path.GetDirectoryName(dir.TrimEnd(Path.DirectorySeparatorChar))
+        End While
+        Return dir
+    End Function
+
+    ''' <summary>Each id of a Connect method with the field it sets and the handlers it adds.</summary>
+    Private Shared Function Connections(file As String) As List(Of String)
+        Dim text = IO.File.ReadAllText(file)
+        text = text.Substring(text.IndexOf("Connect(ByVal connectionId"))
+        text = text.Substring(0, text.IndexOf("End Sub"))
+        Dim result As New List(Of String)
+        For Each m As Match In Regex.Matches(text, "connectionId = (\d+)\)|Me\.\[?(\w+)\]? = CType\(target,\s*([\w.]+)\)|AddHandler CType\(target,\s*([\w.]+)\)\.(\w+), New [\w.]+\(AddressOf Me\.(\w+)\)")
+            If m.Groups(1).Success Then
+                result.Add(m.Groups(1).Value & ":")
+            ElseIf m.Groups(2).Success Then
+                result(result.Count - 1) &= " " & m.Groups(2).Value & " As " & m.Groups(3).Value
+            Else
+                result(result.Count - 1) &= " " & m.Groups(4).Value & "." & m.Groups(5).Value & "=" & m.Groups(6).Value
+            End If
+        Next
+        Return result
+    End Function
+
+    <Theory>
+    <InlineData("SlitHelp", "SlitHelp.Designer.vb")>
+    Public Sub MarkupGivesTheIdsOfTheKeptConnector(window As String, connector As String)
+        Dim generated = Directory.GetFiles(Path.Combine(Src, "obj"), window & ".g.vb", SearchOption.AllDirectories).
+            OrderBy(Function(f) IO.File.GetLastWriteTime(f)).Last()
+        Assert.Equal(Connections(Path.Combine(Src, connector)), Connections(generated))
+    End Sub
+
+    ''' <summary>
+    ''' F1 asks for prefix + stage + "Help" on the stages given; a click asks for the name of each
+    ''' help TextBlock that the code handles. Each section holds as many well-formed paragraphs as
+    ''' its first attribute says.
+    ''' </summary>
+    <Theory>
+    <InlineData("SlitHelp", "SlitCanvas", 0, 4, "SlitHelp.xaml.vb")>
+    Public Sub HelpFileHasEverySectionTheWindowAsksFor(window As String, prefix As String, first As Integer, last As Integer, code As String)
+        Dim names As New HashSet(Of String)
+        For n = first To last
+            names.Add(prefix & n & "Help")
+        Next
+        For Each m As Match In Regex.Matches(IO.File.ReadAllText(Path.Combine(Src, code)), "(\w+Help)\.MouseUp")
+            names.Add(m.Groups(1).Value)
+        Next
+        Dim doc = XDocument.Load(Path.Combine(Src, window & ".xml"))
+        For Each name In names
+            Dim section = doc.Root.Element(name)
+            Assert.True(section IsNot Nothing, name & " is missing")
+            Dim paragraphs = section.Elements("Paragraph").ToList()
+            Assert.Equal(CInt(section.Attributes().First().Value), paragraphs.Count)
+            For Each p In paragraphs
+                Dim a = p.Attributes().Select(Function(x) x.Value).ToList()
+                Assert.Contains(a(1), {"Normal", "Bold", "SemiBold"})
+                Assert.InRange(CInt(a(2)), 0, 3)
+                Assert.True(CDbl(a(3)) > 0 And a(0) <> "" And p.Value <> "", name)
+            Next
+        Next
+    End Sub
+End Class
