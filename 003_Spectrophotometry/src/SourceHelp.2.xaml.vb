@@ -380,6 +380,13 @@ Partial Public Class SourceHelp
 
         HelpStages()
     End Sub
+    Private Sub SourceHelpCanvas1F1_MouseDown(ByVal sender As System.Object, ByVal e As MouseButtonEventArgs) Handles SourceHelpCanvas1F1.MouseDown
+        ' Drag start: MouseMove keeps this point of the popup under the pointer.
+        MousePosition = e.GetPosition(SourceHelpCanvas1F1.Child)
+        SourceHelpCanvas1F1.Child.CaptureMouse()
+        isDragging = True
+    End Sub
+
     Private Sub SourceHelpCanvas1F1_MouseMove(ByVal sender As System.Object, ByVal e As MouseEventArgs) Handles SourceHelpCanvas1F1.MouseMove
 
         If isDragging Then

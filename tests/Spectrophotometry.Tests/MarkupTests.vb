@@ -49,6 +49,7 @@ Public Class MarkupTests
     ''' </summary>
     <Theory>
     <InlineData("SlitHelp", "SlitCanvas", 0, 4, "SlitHelp.xaml.vb")>
+    <InlineData("SourceHelp", "SourceCanvas", 1, 0, "SourceHelp.2.xaml.vb")>
     Public Sub HelpFileHasEverySectionTheWindowAsksFor(window As String, prefix As String, first As Integer, last As Integer, code As String)
         Dim names As New HashSet(Of String)
         For n = first To last

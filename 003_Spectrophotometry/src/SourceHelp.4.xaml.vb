@@ -1,6 +1,0 @@
-Imports System.Windows
-
-Partial Public Class SourceHelp
-    Inherits Window
-
-End Class

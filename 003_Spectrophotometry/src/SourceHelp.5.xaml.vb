@@ -1,4 +1,0 @@
-Partial Public Class SourceHelp
-    Inherits System.Windows.Window
-
-End Class
