@@ -245,6 +245,13 @@ Partial Public Class GratingHelp
         HelpStages()
     End Sub
 
+    Private Sub GratingHelpCanvas1F1_MouseDown(sender As Object, e As MouseButtonEventArgs) Handles GratingHelpCanvas1F1.MouseDown
+        ' Drag start: MouseMove keeps this point of the popup under the cursor.
+        MousePosition = e.GetPosition(GratingHelpCanvas1F1.Child)
+        GratingHelpCanvas1F1.Child.CaptureMouse()
+        isDragging = True
+    End Sub
+
     Private Sub DetectorHelpCanvas1F1_MouseMove(sender As Object, e As MouseEventArgs) Handles GratingHelpCanvas1F1.MouseMove
         If Not isDragging Then Exit Sub
         CurrentPosition = e.GetPosition(g1)

@@ -26,7 +26,8 @@ Public Class MarkupTests
             If m.Groups(1).Success Then
                 result.Add(m.Groups(1).Value & ":")
             ElseIf m.Groups(2).Success Then
-                result(result.Count - 1) &= " " & m.Groups(2).Value & " As " & m.Groups(3).Value
+                ' The generated code names the program's own types with the root namespace.
+                result(result.Count - 1) &= " " & m.Groups(2).Value & " As " & m.Groups(3).Value.Replace("Spectrophotometry.", "")
             Else
                 result(result.Count - 1) &= " " & m.Groups(4).Value & "." & m.Groups(5).Value & "=" & m.Groups(6).Value
             End If
@@ -36,6 +37,7 @@ Public Class MarkupTests
 
     <Theory>
     <InlineData("SlitHelp", "SlitHelp.Designer.vb")>
+    <InlineData("GratingHelp", "GratingHelp.5.xaml.vb")>
     Public Sub MarkupGivesTheIdsOfTheKeptConnector(window As String, connector As String)
         Dim generated = Directory.GetFiles(Path.Combine(Src, "obj"), window & ".g.vb", SearchOption.AllDirectories).
             OrderBy(Function(f) IO.File.GetLastWriteTime(f)).Last()
@@ -49,6 +51,7 @@ Public Class MarkupTests
     ''' </summary>
     <Theory>
     <InlineData("SlitHelp", "SlitCanvas", 0, 4, "SlitHelp.xaml.vb")>
+    <InlineData("GratingHelp", "GratingCanvas", 0, 13, "Grating_Help.xaml.vb")>
     <InlineData("SourceHelp", "SourceCanvas", 1, 0, "SourceHelp.2.xaml.vb")>
     Public Sub HelpFileHasEverySectionTheWindowAsksFor(window As String, prefix As String, first As Integer, last As Integer, code As String)
         Dim names As New HashSet(Of String)
