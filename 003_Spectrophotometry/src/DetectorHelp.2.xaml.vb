@@ -224,6 +224,13 @@ Partial Public Class DetectorHelp
     End Sub
 
 #Region "Drag Pane"
+    Private Sub DetectorHelpCanvas1F1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Input.MouseButtonEventArgs) Handles DetectorHelpCanvas1F1.MouseDown
+        ' Drag start: MouseMove keeps this point of the popup under the cursor.
+        MousePosition = e.GetPosition(DetectorHelpCanvas1F1.Child)
+        DetectorHelpCanvas1F1.Child.CaptureMouse()
+        isDragging = True
+    End Sub
+
     Private Sub DetectorHelpCanvas1F1_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Input.MouseEventArgs) Handles DetectorHelpCanvas1F1.MouseMove
         If isDragging Then
             CurrentPosition = e.GetPosition(g1)

@@ -26,10 +26,10 @@ Public Class MarkupTests
             If m.Groups(1).Success Then
                 result.Add(m.Groups(1).Value & ":")
             ElseIf m.Groups(2).Success Then
-                ' The generated code names the program's own types with the root namespace.
-                result(result.Count - 1) &= " " & m.Groups(2).Value & " As " & m.Groups(3).Value.Replace("Spectrophotometry.", "")
+                ' Types are compared by their own names: the two sides qualify them differently.
+                result(result.Count - 1) &= " " & m.Groups(2).Value & " As " & m.Groups(3).Value.Split("."c).Last()
             Else
-                result(result.Count - 1) &= " " & m.Groups(4).Value & "." & m.Groups(5).Value & "=" & m.Groups(6).Value
+                result(result.Count - 1) &= " " & m.Groups(4).Value.Split("."c).Last() & "." & m.Groups(5).Value & "=" & m.Groups(6).Value
             End If
         Next
         Return result
@@ -37,6 +37,7 @@ Public Class MarkupTests
 
     <Theory>
     <InlineData("SlitHelp", "SlitHelp.Designer.vb")>
+    <InlineData("DetectorHelp", "Detector_HelpDetector_Help.xaml.vb")>
     <InlineData("GratingHelp", "GratingHelp.5.xaml.vb")>
     Public Sub MarkupGivesTheIdsOfTheKeptConnector(window As String, connector As String)
         Dim generated = Directory.GetFiles(Path.Combine(Src, "obj"), window & ".g.vb", SearchOption.AllDirectories).
@@ -51,6 +52,7 @@ Public Class MarkupTests
     ''' </summary>
     <Theory>
     <InlineData("SlitHelp", "SlitCanvas", 0, 4, "SlitHelp.xaml.vb")>
+    <InlineData("DetectorHelp", "DetectorCanvas", 1, 5, "DetectorHelp.2.xaml.vb")>
     <InlineData("GratingHelp", "GratingCanvas", 0, 13, "Grating_Help.xaml.vb")>
     <InlineData("SourceHelp", "SourceCanvas", 1, 0, "SourceHelp.2.xaml.vb")>
     Public Sub HelpFileHasEverySectionTheWindowAsksFor(window As String, prefix As String, first As Integer, last As Integer, code As String)
