@@ -77,4 +77,29 @@ Public Class MarkupTests
             Next
         Next
     End Sub
+
+    ''' <summary>
+    ''' The tree of the overview jumps to a stage by the start of an item's header: every header must
+    ''' start with a text the handler compares, and every such text must have its item.
+    ''' </summary>
+    <Theory>
+    <InlineData("BeamSplitterHelp", "BeamSplitterHelp.xaml.vb")>
+    <InlineData("DetectorHelp", "DetectorHelp.2.xaml.vb")>
+    <InlineData("GratingHelp", "Grating_Help.xaml.vb")>
+    <InlineData("SourceHelp", "SourceHelp.2.xaml.vb")>
+    <InlineData("SlitHelp", "SlitHelp.xaml.vb")>
+    Public Sub TreeHeadersMatchTheStagesTheCodeJumpsTo(window As String, code As String)
+        Dim text = IO.File.ReadAllText(Path.Combine(Src, code))
+        Dim handler = Regex.Match(text, "Sub \w+_SelectedItemChanged\(.*?End Sub", RegexOptions.Singleline).Value
+        Dim compared = Regex.Matches(handler, "(?:Case|=) ""([^""]+)""").Select(Function(m) m.Groups(1).Value).ToList()
+        Dim headers = XDocument.Load(Path.Combine(Src, window & ".xaml")).Descendants().
+            Where(Function(x) x.Name.LocalName = "TreeViewItem").Select(Function(x) x.Attribute("Header").Value).ToList()
+        Assert.NotEmpty(compared)
+        For Each c In compared
+            Assert.Contains(headers, Function(h) h.StartsWith(c))
+        Next
+        For Each h In headers
+            Assert.Contains(compared, Function(c) h.StartsWith(c))
+        Next
+    End Sub
 End Class
