@@ -538,6 +538,13 @@ Partial Public Class SpecHelp
         HelpStages()
     End Sub
 
+    Private Sub SpHelpCanvas1F1_MouseDown(sender As Object, e As MouseButtonEventArgs) Handles SpHelpCanvas1F1.MouseDown
+        ' Drag start: MouseMove keeps this point of the popup under the pointer.
+        Me.MousePosition = e.GetPosition(Me.SpHelpCanvas1F1.Child)
+        Me.SpHelpCanvas1F1.Child.CaptureMouse()
+        Me.isDragging = True
+    End Sub
+
     Private Sub SpHelpCanvas1F1_MouseMove(sender As Object, e As MouseEventArgs) Handles SpHelpCanvas1F1.MouseMove
         If Me.isDragging Then
             Me.CurrentPosition = e.GetPosition(g1)

@@ -37,6 +37,7 @@ Public Class MarkupTests
 
     <Theory>
     <InlineData("SlitHelp", "SlitHelp.Designer.vb")>
+    <InlineData("SpecHelp", "SpecHelp.4.xaml.vb")>
     <InlineData("DetectorHelp", "Detector_HelpDetector_Help.xaml.vb")>
     <InlineData("GratingHelp", "GratingHelp.5.xaml.vb")>
     Public Sub MarkupGivesTheIdsOfTheKeptConnector(window As String, connector As String)
@@ -52,6 +53,7 @@ Public Class MarkupTests
     ''' </summary>
     <Theory>
     <InlineData("SlitHelp", "SlitCanvas", 0, 4, "SlitHelp.xaml.vb")>
+    <InlineData("SpHelp", "SpCanvas", 1, 8, "SpecHelp.2.xaml.vb")>
     <InlineData("DetectorHelp", "DetectorCanvas", 1, 5, "DetectorHelp.2.xaml.vb")>
     <InlineData("GratingHelp", "GratingCanvas", 0, 13, "Grating_Help.xaml.vb")>
     <InlineData("SourceHelp", "SourceCanvas", 1, 0, "SourceHelp.2.xaml.vb")>
@@ -84,6 +86,7 @@ Public Class MarkupTests
     ''' </summary>
     <Theory>
     <InlineData("BeamSplitterHelp", "BeamSplitterHelp.xaml.vb")>
+    <InlineData("SpecHelp", "SpecHelp.2.xaml.vb")>
     <InlineData("DetectorHelp", "DetectorHelp.2.xaml.vb")>
     <InlineData("GratingHelp", "Grating_Help.xaml.vb")>
     <InlineData("SourceHelp", "SourceHelp.2.xaml.vb")>
