@@ -273,13 +273,15 @@ Partial Public Class SolutionHelp
     End Sub
 #Region "Гомеопатические препараты"
     Private Sub txb1_TextChanged(ByVal sender As System.Object, ByVal e As System.Windows.Controls.TextChangedEventArgs) Handles txb1.TextChanged
-        If IsNumeric(txb1.Text) = False Or txb1.IsFocused = False Then
+        ' Only the box being typed in computes; the boxes it fills leave each other alone.
+        If txb1.IsFocused = False Then Exit Sub
+        If IsNumeric(txb1.Text) = False Then
             txb2.Text = ""
             txb3.Text = ""
             Exit Sub
         End If
         ' A fraction of 0.25 shows as 25 percent.
-        txb2.Text = (Convert.ToDouble(txb1.Text) * 100).ToString("0#.#")
+        txb2.Text = (Convert.ToDouble(txb1.Text) * 100).ToString("#0.#")
         ' ToString binds before the unary minus, so the log is rounded to six decimals first, then
         ' the negated string is turned back into a number for Text. For example, 0.25 gives
         ' -0.60206, shown as 0.60206.
@@ -287,7 +289,9 @@ Partial Public Class SolutionHelp
     End Sub
 
     Private Sub txb2_TextChanged(ByVal sender As System.Object, ByVal e As System.Windows.Controls.TextChangedEventArgs) Handles txb2.TextChanged
-        If IsNumeric(txb2.Text) = False Or txb2.IsFocused = False Then
+        ' Only the box being typed in computes; the boxes it fills leave each other alone.
+        If txb2.IsFocused = False Then Exit Sub
+        If IsNumeric(txb2.Text) = False Then
             txb1.Text = ""
             txb3.Text = ""
             Exit Sub
@@ -298,7 +302,9 @@ Partial Public Class SolutionHelp
     End Sub
 
     Private Sub txb3_TextChanged(ByVal sender As System.Object, ByVal e As System.Windows.Controls.TextChangedEventArgs) Handles txb3.TextChanged
-        If IsNumeric(txb3.Text) = False Or txb3.IsFocused = False Then
+        ' Only the box being typed in computes; the boxes it fills leave each other alone.
+        If txb3.IsFocused = False Then Exit Sub
+        If IsNumeric(txb3.Text) = False Then
             txb2.Text = ""
             txb1.Text = ""
             Exit Sub
@@ -306,7 +312,7 @@ Partial Public Class SolutionHelp
 
         ' An input of 2 gives 0.01 as a fraction and 1 as a percentage.
         txb1.Text = Convert.ToDouble((10.0 ^ (-(txb3.Text)))).ToString("0.###")
-        txb2.Text = (((10.0 ^ (-Convert.ToDouble(txb3.Text))) * 100)).ToString("0#.#")
+        txb2.Text = (((10.0 ^ (-Convert.ToDouble(txb3.Text))) * 100)).ToString("#0.#")
     End Sub
 #End Region
 End Class

@@ -37,6 +37,7 @@ Public Class MarkupTests
 
     <Theory>
     <InlineData("SlitHelp", "SlitHelp.Designer.vb")>
+    <InlineData("SolutionHelp", "Solutions.xaml.designer.vb")>
     <InlineData("SpecHelp", "SpecHelp.4.xaml.vb")>
     <InlineData("DetectorHelp", "Detector_HelpDetector_Help.xaml.vb")>
     <InlineData("GratingHelp", "GratingHelp.5.xaml.vb")>
