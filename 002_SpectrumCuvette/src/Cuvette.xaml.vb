@@ -256,10 +256,6 @@ Partial Public Class CuvetteControl
         Dim index As Integer
         For Each file In files
 
-            If realFileName = Path.GetFileNameWithoutExtension(file) Then
-                compCombobox.SelectedIndex = index
-
-            End If
             Dim s As String = Path.GetFileNameWithoutExtension(file)
             Dim tb As TextBlock = New TextBlock()
             For j As Short = 0 To s.Length - 1
@@ -281,6 +277,11 @@ Partial Public Class CuvetteControl
 
             Next
             compCombobox.Items.Add(tb)
+            ' The imported file is selected once its item is in the list.
+            If realFileName = Path.GetFileNameWithoutExtension(file) Then
+                compCombobox.SelectedIndex = index
+
+            End If
 
             index += 1
         Next
