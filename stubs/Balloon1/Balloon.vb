@@ -55,8 +55,14 @@ Public Class Balloon
         End Set
     End Property
 
+    ''' <summary>The content sits a little inside the box.</summary>
+    Shared Sub New()
+        Dim presenter As New FrameworkElementFactory(GetType(ContentPresenter))
+        presenter.SetValue(MarginProperty, New Thickness(5, 2, 5, 2))
+        TemplateProperty.OverrideMetadata(GetType(Balloon), New FrameworkPropertyMetadata(New ControlTemplate(GetType(Balloon)) With {.VisualTree = presenter}))
+    End Sub
+
     Public Sub New()
-        Padding = New Thickness(4, 2, 4, 2)
         Background = Brushes.LightYellow
     End Sub
 
