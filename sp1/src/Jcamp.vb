@@ -14,7 +14,6 @@ Public Module Jcamp
         Dim points As New List(Of Double())
         Dim table As String = ""
         Dim lastDif As Boolean
-        Dim x As Double
         For Each raw In text.Split(ControlChars.Lf)
             Dim line = raw.Split(New String() {"$$"}, StringSplitOptions.None)(0).Trim()
             If line.StartsWith("##") Then
@@ -33,7 +32,7 @@ Public Module Jcamp
                 Dim endsInDif As Boolean
                 Dim v = Values(line, endsInDif)
                 Dim deltaX = (Number(labels("LASTX")) - Number(labels("FIRSTX"))) / (Number(labels("NPOINTS")) - 1)
-                x = v(0) * Factor(labels, "XFACTOR")
+                Dim x = v(0) * Factor(labels, "XFACTOR")
                 ' After a line that ends in DIF form, the next line repeats its last Y as a check.
                 Dim first = If(lastDif, 2, 1)
                 For i = first To v.Count - 1
