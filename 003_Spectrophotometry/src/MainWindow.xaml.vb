@@ -43,7 +43,6 @@ Partial Class MainWindow
         Canvas.SetLeft(element, -element.Width)
         Canvas.SetTop(element, Canvas.GetTop(Table) - element.Height)
         MainCanvas.Children.Add(element)
-        obj2 = element
         MoveIn(element)
     End Sub
 
@@ -77,7 +76,6 @@ Partial Class MainWindow
         Storyboard.SetTargetProperty(y, New PropertyPath("(Canvas.Left)"))
         disappearStoryboard.Children.Add(y)
         disappearStoryboard.Begin()
-        obj1 = sender
         Cursor = Cursors.Wait
     End Sub
 
