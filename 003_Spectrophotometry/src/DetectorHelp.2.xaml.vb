@@ -59,7 +59,7 @@ Partial Public Class DetectorHelp
 
     Private Sub MainWindow_PreviewMouseUp(ByVal sender As Object, ByVal e As System.Windows.Input.MouseButtonEventArgs) Handles Me.PreviewMouseUp
         If TypeOf e.OriginalSource Is Grid Then
-        ElseIf TypeOf e.OriginalSource Is Primitives.Thumb Then
+        ElseIf TypeOf e.OriginalSource Is Primitives.Thumb And TypeOf e.Source Is AnimControl.AnimControl Then
             ' The new speed is applied when the slider thumb is released, not while it is dragged.
             Dim beg1 As BeginStoryboard = MainCanvas.FindResource(CType(e.Source, AnimControl.AnimControl).BeginStrb)
             beg1.Storyboard.SpeedRatio = CType(e.Source, AnimControl.AnimControl).Speed
@@ -225,9 +225,10 @@ Partial Public Class DetectorHelp
 
 #Region "Drag Pane"
     Private Sub DetectorHelpCanvas1F1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Input.MouseButtonEventArgs) Handles DetectorHelpCanvas1F1.MouseDown
-        ' Drag start: MouseMove keeps this point of the popup under the cursor.
+        ' Drag start: MouseMove keeps this point of the popup under the cursor. The capture spans
+        ' the popup's subtree, so X still gets its own mouse-up.
         MousePosition = e.GetPosition(DetectorHelpCanvas1F1.Child)
-        DetectorHelpCanvas1F1.Child.CaptureMouse()
+        Mouse.Capture(DetectorHelpCanvas1F1.Child, CaptureMode.SubTree)
         isDragging = True
     End Sub
 

@@ -246,9 +246,10 @@ Partial Public Class GratingHelp
     End Sub
 
     Private Sub GratingHelpCanvas1F1_MouseDown(sender As Object, e As MouseButtonEventArgs) Handles GratingHelpCanvas1F1.MouseDown
-        ' Drag start: MouseMove keeps this point of the popup under the cursor.
+        ' Drag start: MouseMove keeps this point of the popup under the cursor. The capture spans
+        ' the popup's subtree, so X still gets its own mouse-up.
         MousePosition = e.GetPosition(GratingHelpCanvas1F1.Child)
-        GratingHelpCanvas1F1.Child.CaptureMouse()
+        Mouse.Capture(GratingHelpCanvas1F1.Child, CaptureMode.SubTree)
         isDragging = True
     End Sub
 

@@ -137,9 +137,10 @@ Public Class SlitHelp
     End Sub
 
     Private Sub SlitHelpCanvas1F1_MouseDown(sender As Object, e As MouseButtonEventArgs)
-        ' Drag start: MouseMove keeps this point of the popup under the cursor.
+        ' Drag start: MouseMove keeps this point of the popup under the cursor. The capture spans
+        ' the popup's subtree, so X still gets its own mouse-up.
         MousePosition = e.GetPosition(SlitHelpCanvas1F1.Child)
-        SlitHelpCanvas1F1.Child.CaptureMouse()
+        Mouse.Capture(SlitHelpCanvas1F1.Child, CaptureMode.SubTree)
         isDragging = True
     End Sub
 
@@ -199,7 +200,7 @@ Public Class SlitHelp
         If TypeOf (e.OriginalSource) Is Grid Then
             Exit Sub
         End If
-        If TypeOf (e.OriginalSource) Is Primitives.Thumb Then
+        If TypeOf (e.OriginalSource) Is Primitives.Thumb And TypeOf (e.Source) Is AnimControl.AnimControl Then
             Dim beg As BeginStoryboard = Me.MainCanvas.FindResource(DirectCast(e.Source, AnimControl.AnimControl).BeginStrb)
             ' Releasing the thumb applies the control's Speed as the SpeedRatio of its storyboard.
             beg.Storyboard.SpeedRatio = (DirectCast(e.Source, AnimControl.AnimControl)).Speed

@@ -82,11 +82,11 @@ Partial Public Class SourceHelp
 
         Dim beg As BeginStoryboard
 
-        ' A mouse-up on a Grid is ignored. Releasing a Thumb copies the control's Speed into
-        ' SpeedRatio, and the Thumb must sit inside an AnimControl or the cast throws.
+        ' A mouse-up on a Grid is ignored. Releasing the Thumb of an AnimControl copies the
+        ' control's Speed into SpeedRatio; other thumbs (scroll bars) are ignored.
         If TypeOf e.OriginalSource Is Grid Then
 
-        ElseIf TypeOf e.OriginalSource Is Primitives.Thumb Then
+        ElseIf TypeOf e.OriginalSource Is Primitives.Thumb And TypeOf e.Source Is AnimControl.AnimControl Then
 
             beg = CType(MainCanvas.FindResource(CType(e.Source, AnimControl.AnimControl).BeginStrb), BeginStoryboard)
             beg.Storyboard.SpeedRatio = CType(e.Source, AnimControl.AnimControl).Speed
@@ -381,9 +381,10 @@ Partial Public Class SourceHelp
         HelpStages()
     End Sub
     Private Sub SourceHelpCanvas1F1_MouseDown(ByVal sender As System.Object, ByVal e As MouseButtonEventArgs) Handles SourceHelpCanvas1F1.MouseDown
-        ' Drag start: MouseMove keeps this point of the popup under the pointer.
+        ' Drag start: MouseMove keeps this point of the popup under the pointer. The capture spans
+        ' the popup's subtree, so X still gets its own mouse-up.
         MousePosition = e.GetPosition(SourceHelpCanvas1F1.Child)
-        SourceHelpCanvas1F1.Child.CaptureMouse()
+        Mouse.Capture(SourceHelpCanvas1F1.Child, CaptureMode.SubTree)
         isDragging = True
     End Sub
 

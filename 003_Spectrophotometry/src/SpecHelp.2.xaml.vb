@@ -57,7 +57,7 @@ Partial Public Class SpecHelp
         End If
         ' Releasing a thumb copies the AnimControl's Speed to the storyboard's SpeedRatio. Speed
         ' changes take effect on release, not while dragging.
-        If TypeOf e.OriginalSource Is System.Windows.Controls.Primitives.Thumb Then
+        If TypeOf e.OriginalSource Is System.Windows.Controls.Primitives.Thumb And TypeOf e.Source Is AnimControl.AnimControl Then
             Dim x As BeginStoryboard = CType(MainCanvas.FindResource(CType(e.Source, AnimControl.AnimControl).BeginStrb), BeginStoryboard)
             x.Storyboard.SpeedRatio = CType(e.Source, AnimControl.AnimControl).Speed
         Else
@@ -539,9 +539,10 @@ Partial Public Class SpecHelp
     End Sub
 
     Private Sub SpHelpCanvas1F1_MouseDown(sender As Object, e As MouseButtonEventArgs) Handles SpHelpCanvas1F1.MouseDown
-        ' Drag start: MouseMove keeps this point of the popup under the pointer.
+        ' Drag start: MouseMove keeps this point of the popup under the pointer. The capture spans
+        ' the popup's subtree, so X still gets its own mouse-up.
         Me.MousePosition = e.GetPosition(Me.SpHelpCanvas1F1.Child)
-        Me.SpHelpCanvas1F1.Child.CaptureMouse()
+        Mouse.Capture(Me.SpHelpCanvas1F1.Child, CaptureMode.SubTree)
         Me.isDragging = True
     End Sub
 

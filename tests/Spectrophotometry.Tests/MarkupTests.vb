@@ -82,6 +82,27 @@ Public Class MarkupTests
     End Sub
 
     ''' <summary>
+    ''' SelectHelpDoc adds a viewer for a 550-wide page, margin 10, to row 0 of the note's grid: the
+    ''' grid must be wide enough, and the bar with Ref and X must lie in a row of its own.
+    ''' </summary>
+    <Theory>
+    <InlineData("SourceHelp")>
+    <InlineData("GratingHelp")>
+    <InlineData("DetectorHelp")>
+    <InlineData("SlitHelp")>
+    <InlineData("SpecHelp")>
+    Public Sub HelpNoteHasRoomForThePageAndKeepsItsBarClear(window As String)
+        Dim popup = XDocument.Load(Path.Combine(Src, window & ".xaml")).Descendants().
+            Single(Function(x) x.Name.LocalName = "Popup" AndAlso x.Attributes().Any(Function(a) a.Value.EndsWith("HelpCanvas1F1")))
+        Dim grid = popup.Elements().Single()
+        Assert.True(CDbl(grid.Attribute("Width").Value) >= 570)
+        Dim bar = popup.Descendants().Single(Function(x) x.Attributes().Any(Function(a) a.Name.LocalName = "Name" And a.Value = "Ref")).
+            AncestorsAndSelf().First(Function(x) x.Parent Is grid)
+        Assert.NotEqual("0", If(bar.Attribute("Grid.Row")?.Value, "0"))
+        Assert.True(grid.Elements().Where(Function(x) x.Name.LocalName = "Grid.RowDefinitions").Elements().Count() > 1)
+    End Sub
+
+    ''' <summary>
     ''' The tree of the overview jumps to a stage by the start of an item's header: every header must
     ''' start with a text the handler compares, and every such text must have its item.
     ''' </summary>
