@@ -69,9 +69,9 @@ Partial Public Class DetectorHelp
 
     Private Sub MainWindow_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Input.KeyEventArgs) Handles Me.KeyDown
         If (e.Key = Key.F1) AndAlso stg > 0 Then
-            ' For example, stage 3 gives "DetectorCanvas3Help". Stage 0 is the overview and has no
-            ' F1 help.
-            Dim f1 As String = "DetectorCanvas" + LTrim(stg) + "Help"
+            ' The section is that of the canvas the stage shows (see HelpStages): stage 1 gives
+            ' "DetectorCanvas3Help". Stage 0 is the overview and has no F1 help.
+            Dim f1 As String = "DetectorCanvas" + LTrim(Choose(stg, 3, 1, 2, 4, 5)) + "Help"
             SelectHelpDoc(f1)
             DetectorHelpCanvas1F1.IsOpen = True
         End If

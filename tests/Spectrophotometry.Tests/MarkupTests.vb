@@ -102,6 +102,18 @@ Public Class MarkupTests
         Assert.True(grid.Elements().Where(Function(x) x.Name.LocalName = "Grid.RowDefinitions").Elements().Count() > 1)
     End Sub
 
+    ''' <summary>A storyboard whose target is not named in its window throws when it begins.</summary>
+    <Fact>
+    Public Sub StoryboardsTargetNamedParts()
+        For Each file In Directory.GetFiles(Src, "*.xaml")
+            Dim text = IO.File.ReadAllText(file)
+            Dim names = Regex.Matches(text, "\bName=""(\w+)""").Select(Function(m) m.Groups(1).Value).ToHashSet()
+            For Each m As Match In Regex.Matches(text, "Storyboard\.TargetName=""(\w+)""")
+                Assert.True(names.Contains(m.Groups(1).Value), Path.GetFileName(file) & ": " & m.Groups(1).Value)
+            Next
+        Next
+    End Sub
+
     ''' <summary>
     ''' The tree of the overview jumps to a stage by the start of an item's header: every header must
     ''' start with a text the handler compares, and every such text must have its item.
