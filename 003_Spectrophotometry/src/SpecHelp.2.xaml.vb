@@ -163,6 +163,7 @@ Partial Public Class SpecHelp
             Case 1
                 SpHelpCanvas0.Visibility = Windows.Visibility.Collapsed
                 SpHelpCanvas1.Visibility = Windows.Visibility.Visible
+                SpHelpCanvas1Point1.Visibility = Windows.Visibility.Collapsed
                 SpHelpCanvas2.Visibility = Windows.Visibility.Collapsed
                 SpHelpCanvas3.Visibility = Windows.Visibility.Collapsed
                 SpHelpCanvas4.Visibility = Windows.Visibility.Collapsed
@@ -458,6 +459,7 @@ Partial Public Class SpecHelp
         l.Y2 = SpecIntervalY
         l.Stroke = New SolidColorBrush(Colors.Red)
         l.StrokeThickness = 3
+        SpHelpCanvas1Point1.Children.Add(l)
 
         For min = 1 To 4
             Dim t As TextBlock = New TextBlock

@@ -89,7 +89,8 @@ Partial Public Class spec
         End If
     End Sub
 
-    Private Sub spec_MouseUp(sender As Object, e As MouseButtonEventArgs) Handles Me.MouseUp
+    ''' <summary>A dialog opened by a double-click takes the capture; losing it ends the drag too.</summary>
+    Private Sub spec_MouseUp(sender As Object, e As MouseEventArgs) Handles Me.MouseUp, Me.LostMouseCapture
         ReleaseMouseCapture()
         isDragging = False
     End Sub
