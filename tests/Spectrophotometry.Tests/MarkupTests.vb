@@ -102,6 +102,19 @@ Public Class MarkupTests
         Assert.True(grid.Elements().Where(Function(x) x.Name.LocalName = "Grid.RowDefinitions").Elements().Count() > 1)
     End Sub
 
+    ''' <summary>Text on the dark stage pages needs a light brush of its own: the default is black.</summary>
+    <Fact>
+    Public Sub TextOnDarkPagesIsLight()
+        For Each file In Directory.GetFiles(Src, "*Help.xaml")
+            For Each page In XDocument.Load(file).Descendants().Where(Function(x) x.Name.LocalName = "Canvas" AndAlso CStr(x.Attribute("Background")) = "#FF1C2333")
+                For Each block In page.Descendants().Where(Function(x) x.Name.LocalName = "TextBlock")
+                    Dim c = System.Drawing.Color.FromName(If(CStr(block.Attribute("Foreground")), "Black"))
+                    Assert.True(0.2126 * c.R + 0.7152 * c.G + 0.0722 * c.B > 128, Path.GetFileName(file) & ": " & CStr(block.Attribute("Text")))
+                Next
+            Next
+        Next
+    End Sub
+
     ''' <summary>A storyboard whose target is not named in its window throws when it begins.</summary>
     <Fact>
     Public Sub StoryboardsTargetNamedParts()
