@@ -17,18 +17,7 @@ Public Class Quotient
         Set(ByVal value As String)
             _Nom = value
             Nm.Text = value
-            If Denm.ActualWidth > Nm.ActualWidth Then
-                QL.Width = Denm.ActualWidth + 5
-                Nm.Width = Denm.ActualWidth
-                Denm.Width = Denm.ActualWidth
-                Me.Width = Denm.ActualWidth
-
-            Else
-                QL.Width = Nm.ActualWidth + 5
-                Denm.Width = Nm.ActualWidth
-                Nm.Width = Denm.Width
-                Me.Width = Nm.ActualWidth
-            End If
+            Fit()
         End Set
     End Property
     Private _Denominator As String
@@ -39,38 +28,30 @@ Public Class Quotient
         Set(ByVal value As String)
             _Denominator = value
             Denm.Text = value
-            Denm.Measure(New Size(x, y))
-            Dim w As Double = Denm.DesiredSize.Width
-            If Denm.ActualWidth > Nm.ActualWidth Then
-                QL.Width = Denm.ActualWidth + 5
-                Nm.Width = Denm.ActualWidth
-                Denm.Width = Denm.ActualWidth
-                Me.Width = Denm.ActualWidth
-            Else
-                QL.Width = Nm.ActualWidth + 5
-                Denm.Width = Nm.ActualWidth
-                Nm.Width = Denm.Width
-                Me.Width = Nm.ActualWidth
-            End If
+            Fit()
         End Set
     End Property
 
     ''' <summary>
-    ''' Before the first layout pass both ActualWidths are 0, so the fit is redone here once the
-    ''' parts have been measured.
+    ''' Both texts take the natural width of the wider one, centred over the bar, which is 5
+    ''' wider. The widths are measured afresh: ActualWidth is 0 before the first layout pass and,
+    ''' once Width is set, only repeats it.
     ''' </summary>
+    Private Sub Fit()
+        Nm.Width = Double.NaN
+        Denm.Width = Double.NaN
+        Nm.Measure(New Size(Double.PositiveInfinity, Double.PositiveInfinity))
+        Denm.Measure(New Size(Double.PositiveInfinity, Double.PositiveInfinity))
+        Dim w As Double = Math.Max(Nm.DesiredSize.Width, Denm.DesiredSize.Width)
+        QL.Width = w + 5
+        Nm.Width = w
+        Denm.Width = w
+        Me.Width = w
+    End Sub
+
+    ''' <summary>In the window the texts may take another font, so the fit is redone.</summary>
     Private Sub Quotient_Loaded(sender As Object, e As System.Windows.RoutedEventArgs) Handles Me.Loaded
-        If Denm.ActualWidth > Nm.ActualWidth Then
-            QL.Width = Denm.ActualWidth + 5
-            Nm.Width = Denm.ActualWidth
-            Denm.Width = Denm.ActualWidth
-            Me.Width = Denm.ActualWidth
-        Else
-            QL.Width = Nm.ActualWidth + 5
-            Denm.Width = Nm.ActualWidth
-            Nm.Width = Denm.Width
-            Me.Width = Nm.ActualWidth
-        End If
+        Fit()
     End Sub
 
     Private _QColor As Brush
@@ -87,22 +68,9 @@ Public Class Quotient
         End Set
     End Property
 
-    ''' <summary>
-    ''' ActualWidth changes only after a layout pass, so this handler redoes the fit once the
-    ''' numerator's new text is measured. The setters alone still see the old widths.
-    ''' </summary>
+    ''' <summary>A change of the numerator's size redoes the fit.</summary>
     Private Sub Nm_SizeChanged(sender As Object, e As SizeChangedEventArgs) Handles Nm.SizeChanged
-        If Denm.ActualWidth > Nm.ActualWidth Then
-            QL.Width = Denm.ActualWidth + 5
-            Nm.Width = Denm.ActualWidth
-            Denm.Width = Denm.ActualWidth
-            Me.Width = Denm.ActualWidth
-        Else
-            QL.Width = Nm.ActualWidth + 5
-            Denm.Width = Nm.ActualWidth
-            Nm.Width = Denm.Width
-            Me.Width = Nm.ActualWidth
-        End If
+        Fit()
     End Sub
 End Class
 ''' <summary>

@@ -13,7 +13,7 @@ Partial Public Class Integral
         End Get
         Set(ByVal value As String)
             _TopLimit = value
-            LowLi.Text = value
+            UpLim.Text = value
         End Set
     End Property
 
@@ -24,7 +24,7 @@ Partial Public Class Integral
         End Get
         Set(ByVal value As String)
             _BottomLimit = value
-            UpLim.Text = value
+            LowLi.Text = value
         End Set
     End Property
     Private _fx As String

@@ -115,6 +115,40 @@ Public Class MarkupTests
         Next
     End Sub
 
+    ''' <summary>Two texts placed at the same point of a page cover each other.</summary>
+    <Fact>
+    Public Sub NoTwoTextsOfAPageShareAPlace()
+        For Each file In Directory.GetFiles(Src, "*Help.xaml")
+            For Each page In XDocument.Load(file).Descendants().Where(Function(x) x.Name.LocalName = "Canvas")
+                Dim places = page.Elements().Where(Function(x) x.Name.LocalName = "TextBlock" AndAlso x.Attribute("Canvas.Top") IsNot Nothing).
+                    Select(Function(x) CStr(x.Attribute("Canvas.Left")) & "," & CStr(x.Attribute("Canvas.Top"))).ToList()
+                Assert.True(places.Distinct().Count() = places.Count, Path.GetFileName(file) & ": " & String.Join(" ", places))
+            Next
+        Next
+    End Sub
+
+    ''' <summary>A tool tip spelled from a drawn part's field name tells the reader nothing.</summary>
+    <Fact>
+    Public Sub NoToolTipRepeatsAFieldName()
+        For Each file In Directory.GetFiles(Src, "*Help.xaml")
+            For Each m As Match In Regex.Matches(IO.File.ReadAllText(file), "<(?!Button)[\w:]+ [^>]*Name=""(\w+)""[^>]*ToolTip=""([^""]+)""")
+                Assert.NotEqual(m.Groups(1).Value.TrimEnd("0123456789".ToCharArray()).ToLower(), m.Groups(2).Value.Replace(" ", "").ToLower())
+            Next
+        Next
+    End Sub
+
+    ''' <summary>Each Solutions page has one title, the text its tree item shows.</summary>
+    <Fact>
+    Public Sub SolutionPagesHaveTheTitleOfTheirTreeItem()
+        Dim doc = XDocument.Load(Path.Combine(Src, "SolutionHelp.xaml"))
+        Dim titles = doc.Descendants().Where(Function(x) x.Name.LocalName = "String").ToDictionary(Function(x) x.Attributes().First().Value, Function(x) x.Value)
+        For k = 1 To 13
+            Dim page = doc.Descendants().Single(Function(x) x.Name.LocalName = "Canvas" AndAlso x.Attributes().Any(Function(a) a.Value = "SolutionCanvas" & k))
+            Dim title = CStr(page.Elements().Single(Function(x) CStr(x.Attribute("FontWeight")) = "Bold").Attribute("Text"))
+            Assert.Contains(title, {titles("SolutionTreeViewTitle" & k), "{StaticResource SolutionTreeViewTitle" & k & "}"})
+        Next
+    End Sub
+
     ''' <summary>A storyboard whose target is not named in its window throws when it begins.</summary>
     <Fact>
     Public Sub StoryboardsTargetNamedParts()
