@@ -7,8 +7,6 @@ Imports System.Windows.Media
 ''' </summary>
 Public Class Quotient
     Inherits UserControl
-    Dim x As Double
-    Dim y As Double
     Private _Nom As String
     Public Property Nominator As String
         Get
