@@ -245,9 +245,9 @@ Partial Public Class CuvetteControl
         End If
 
         Dim realFileName As String = Path.GetFileNameWithoutExtension(fileName)
-        ' Components\spectrum.jdx must exist, because it is renamed to the chosen file name and
-        ' then overwritten with the chosen file's text.
-        FileSystem.Rename("Components\spectrum.jdx", Directory.GetCurrentDirectory() + "\Components\" + Path.GetFileName(fileName))
+        ' Components\spectrum.jdx, while it is there, is renamed to the chosen file name, unless a
+        ' file of that name is there already; either is then overwritten with the chosen file's text.
+        If File.Exists("Components\spectrum.jdx") And Not File.Exists("Components\" + Path.GetFileName(fileName)) Then FileSystem.Rename("Components\spectrum.jdx", Directory.GetCurrentDirectory() + "\Components\" + Path.GetFileName(fileName))
         Dim text As String = File.ReadAllText(fileName)
         File.WriteAllText(Directory.GetCurrentDirectory() + "\Components\" + Path.GetFileName(fileName), text)
         compCombobox.Items.Clear()
