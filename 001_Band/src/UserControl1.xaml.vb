@@ -65,8 +65,8 @@ Partial Public Class UserControl1
         End Get
         Set(ByVal value As String)
             _ShowLimitLines = value
-            ' Redraws even when LimitLines is zero.
-            DrawLimitLines()
+            ' Like LimitLines, draws only once the lines have a length.
+            If _LimitLines > 0 Then DrawLimitLines()
         End Set
     End Property
 

@@ -96,6 +96,7 @@ Public Class BeamSplitterHelp
                 Prev.IsEnabled = False
                 Next1.IsEnabled = True
             Case 1
+                Canvas0.Visibility = Windows.Visibility.Hidden
                 Canvas1.Visibility = Windows.Visibility.Visible
                 Canvas2.Visibility = Windows.Visibility.Hidden
                 Canvas3.Visibility = Windows.Visibility.Hidden

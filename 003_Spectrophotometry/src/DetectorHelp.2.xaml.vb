@@ -133,6 +133,7 @@ Partial Public Class DetectorHelp
                 Next1.IsEnabled = True
 
             Case 1
+                DetectorCanvas0.Visibility = Windows.Visibility.Hidden
                 DetectorCanvas1.Visibility = Windows.Visibility.Hidden
                 DetectorCanvas2.Visibility = Windows.Visibility.Hidden
                 DetectorCanvas3.Visibility = Windows.Visibility.Visible
@@ -210,7 +211,11 @@ Partial Public Class DetectorHelp
             Case "Photodiode Array"
                 stg = 5
         End Select
-        ' Stages 1 to 5 never hide the overview canvas, so it is hidden here.
+        ' A topic may lie far from the page shown, and each stage hides only some of the others.
+        For Each page As UIElement In {DetectorCanvas1, DetectorCanvas2, DetectorCanvas3, DetectorCanvas4, DetectorCanvas5}
+            page.Visibility = Windows.Visibility.Hidden
+        Next
+        ' Only stage 1 hides the overview canvas, so it is hidden here for a jump to stages 2 to 5.
         DetectorCanvas0.Visibility = Windows.Visibility.Hidden
         HelpStages()
     End Sub
@@ -317,6 +322,7 @@ Partial Public Class DetectorHelp
                         text = ""
                         my_paragraphs.Item(i - 1).Inlines.Add(text)
                         myflowDoc.Blocks.Add(my_paragraphs.Item(i - 1))
+                        reader.Close()
                         Return
                     End If
                     myflowDoc.Blocks.Add(my_paragraphs.Item(i - 1))
@@ -324,5 +330,6 @@ Partial Public Class DetectorHelp
                 myFDSV.Document = myflowDoc
             End If
         End While
+        reader.Close()
     End Sub
 End Class

@@ -126,6 +126,10 @@ Partial Public Class GratingHelp
                 stg = 13
         End Select
 
+        ' A topic may lie far from the page shown, and each stage hides only its neighbours.
+        For Each page As UIElement In {GratingCanvas1, GratingCanvas2, GratingCanvas3, GratingCanvas4, GratingCanvas5, GratingCanvas6, GratingCanvas7, GratingCanvas8, GratingCanvas9, GratingCanvas10, GratingCanvas11, GratingCanvas12, GratingCanvas13}
+            page.Visibility = Windows.Visibility.Hidden
+        Next
         GratingCanvas0.Visibility = Windows.Visibility.Hidden
         HelpStages()
     End Sub
@@ -149,12 +153,17 @@ Partial Public Class GratingHelp
         Dim ddag As Decimal
         Dim Dg As New TextBlock
 
+        ' The scales of the last calculation (the only unnamed children) go before new ones are
+        ' drawn, and no lines per mm gives no scale.
+        For Each old In GratingCanvas13.Children.OfType(Of FrameworkElement)().Where(Function(x) x.Name = "").ToList()
+            GratingCanvas13.Children.Remove(old)
+        Next
+        If m = 0 Then Exit Sub
         For n = 1 To NumOrders
 
             ' This is the grating equation solved for wavelength in nm: (sin of the TextBox1 angle
             ' + sin of the outgoing angle) / m * 1e6 / n. For example, 30 and 30 degrees with m =
-            ' 1000 give 1000 nm in order 1 and 500 nm in order 2. An m of zero throws on the
-            ' Decimal division.
+            ' 1000 give 1000 nm in order 1 and 500 nm in order 2.
             ddmax = (1 / m * (Math.Sin(d * Math.PI / 180) + Math.Sin(theta * Math.PI / 180)) * 1000000) / n
             ddmin = (1 / m * (Math.Sin(d * Math.PI / 180) + Math.Sin(alpha * Math.PI / 180)) * 1000000) / n
 
@@ -339,6 +348,7 @@ Partial Public Class GratingHelp
                         s = ""
                         oFPs(n - 1).Inlines.Add(s)
                         flowdoc.Blocks.Add(oFPs(n - 1))
+                        xmlReader1.Close()
                         Exit Sub
                     Else
                         flowdoc.Blocks.Add(oFPs(n - 1))
@@ -347,6 +357,7 @@ Partial Public Class GratingHelp
                 sv.Document = flowdoc
             End If
         End While
+        xmlReader1.Close()
     End Sub
 
 

@@ -811,7 +811,7 @@ Partial Public Class GratingHelp
                 With Text1
                     .FontSize = 16
                     .Foreground = Brushes.Silver
-                    .Text = "d(Sin i + d Sin r) =  "
+                    .Text = "d(Sin i + Sin r) =  "
 
                 End With
                 GratingCanvas11.Children.Add(Text1)
@@ -830,7 +830,7 @@ Partial Public Class GratingHelp
                 ' The x offset of 143 from the left edge of Text1 assumes Text1's rendered width
                 ' at size 16. Changing that text or its font will not move this glyph. The extra
                 ' unit on top aligns it with the Symbol font's baseline.
-                Canvas.SetLeft(Text2, 530 + 132 + 11)
+                Canvas.SetLeft(Text2, 530 + 118 + 11)
                 Canvas.SetTop(Text2, 451)
 
                 ' As with bs3, FindResource throws if "bs11" cannot be found from MainCanvas.

@@ -101,9 +101,9 @@ Partial Class MainWindow
         For Each file In files
             file2 = Path.GetFileNameWithoutExtension(file)
             ' Only the three data files named here are kept. Every other file in the folder is
-            ' renamed to Spectrum.jdx and emptied.
+            ' renamed to Spectrum.jdx, replacing one renamed before, and emptied.
             If Not (file2 = "KMnO4" Or file2 = "K2Cr2O7" Or file2 = "Reference") Then
-                Rename(file, cdir & "\Spectrum.jdx")
+                System.IO.File.Move(file, cdir & "\Spectrum.jdx", True)
                 newText = ""
                 System.IO.File.WriteAllText(cdir & "\Spectrum.jdx", newText)
             End If

@@ -65,6 +65,7 @@ Public Class SlitHelp
                 Prev.IsEnabled = False
                 Next1.IsEnabled = True
             Case 1
+                SlitCanvas0.Visibility = Visibility.Collapsed
                 SlitCanvas1.Visibility = Visibility.Visible
                 SlitCanvas2.Visibility = Visibility.Collapsed
                 SlitCanvas3.Visibility = Visibility.Collapsed
@@ -131,7 +132,7 @@ Public Class SlitHelp
             Case "Slit width = 0.5"
                 stg = 4
         End Select
-        ' HelpStages never hides SlitCanvas0 for stages 1 to 4, so it is hidden here.
+        ' Only stage 1 hides SlitCanvas0, so it is hidden here for a jump to stages 2 to 4.
         SlitCanvas0.Visibility = Visibility.Collapsed
         HelpStages()
     End Sub
@@ -281,6 +282,7 @@ Public Class SlitHelp
                         s = ""
                         usedPar(i - 1).Inlines.Add(s)
                         d.Blocks.Add(usedPar(i - 1))
+                        reader.Close()
                         Exit Sub
                     End If
                     d.Blocks.Add(usedPar(i - 1))
@@ -288,5 +290,6 @@ Public Class SlitHelp
                 tmp.Document = d
             End If
         End While
+        reader.Close()
     End Sub
 End Class

@@ -250,8 +250,11 @@ Partial Public Class SolutionHelp
             Case Me.FindResource("SolutionTreeViewTitle13")
                 stg = 13
         End Select
-        ' A tree jump is not a one-step move, so the menu page is hidden here rather than by
-        ' HelpStages.
+        ' A tree jump is not a one-step move, so the page it leaves and the menu page are hidden
+        ' here rather than by HelpStages.
+        For Each page As UIElement In {SolutionCanvas1, SolutionCanvas2, SolutionCanvas3, SolutionCanvas4, SolutionCanvas5, SolutionCanvas6, SolutionCanvas7, SolutionCanvas8, SolutionCanvas9, SolutionCanvas10, SolutionCanvas11, SolutionCanvas12, SolutionCanvas13}
+            page.Visibility = 2
+        Next
         SolutionCanvas0.Visibility = 2
         ' Clearing the selection raises SelectedItemChanged again with Nothing, which the guard
         ' above ends.

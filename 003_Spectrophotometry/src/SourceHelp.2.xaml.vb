@@ -131,6 +131,7 @@ Partial Public Class SourceHelp
             Next1.IsEnabled = True
 
         ElseIf stgstring = "1" Then
+            SourceCanvas0.Visibility = Windows.Visibility.Hidden
             SourceCanvas1.Visibility = Windows.Visibility.Visible
             SourceCanvas2.Visibility = Windows.Visibility.Hidden
             SourceCanvas3.Visibility = Windows.Visibility.Hidden
@@ -341,8 +342,11 @@ Partial Public Class SourceHelp
                 stg = 11
             End If
 
-            ' Only stage 0 controls SourceCanvas0, so the home page has to be hidden here before
-            ' jumping to a topic.
+            ' A topic may lie far from the page shown, and only stages 0 and 1 set SourceCanvas0, so
+            ' every page is hidden here before jumping to a topic.
+            For Each page As UIElement In {SourceCanvas1, SourceCanvas2, SourceCanvas3, SourceCanvas4, SourceCanvas5, SourceCanvas6, SourceCanvas7, SourceCanvas8, SourceCanvas9, SourceCanvas10, SourceCanvas11}
+                page.Visibility = Windows.Visibility.Hidden
+            Next
             SourceCanvas0.Visibility = Windows.Visibility.Hidden
             HelpStages()
         End If
@@ -353,9 +357,7 @@ Partial Public Class SourceHelp
     Private Sub SourceHelp_MouseWheel(sender As Object, e As MouseWheelEventArgs) Handles Me.MouseWheel
 
 
-        ' Only a single notch of exactly -120 or 120 moves the page. This handler and
-        ' DetectorHelp_MouseWheel both handle Me.MouseWheel, so one notch runs the step twice, and
-        ' the second run rechecks the buttons after the first page change.
+        ' Only a single notch of exactly -120 or 120 moves the page, one stage a notch.
         If e.Delta = -120 And Next1.IsEnabled = True Then
             stg = stg + 1
         End If
@@ -368,7 +370,7 @@ Partial Public Class SourceHelp
 
     End Sub
 
-    Private Sub DetectorHelp_MouseWheel(sender As Object, e As MouseWheelEventArgs) Handles Me.MouseWheel
+    Private Sub DetectorHelp_MouseWheel(sender As Object, e As MouseWheelEventArgs)
 
         If e.Delta = -120 And Next1.IsEnabled = True Then
             stg = stg + 1
@@ -507,6 +509,7 @@ Partial Public Class SourceHelp
 
             End If
         End While
+        xtr.Close()
     End Sub
 
 End Class

@@ -78,13 +78,17 @@ Partial Public Class SpecHelp
                         temp = ""
                         parlist(counter - 1).Inlines.Add(temp)
                         myfd.Blocks.Add(parlist(counter - 1))
+                        myreader.Close()
                         Return
                     Else
                         myfd.Blocks.Add(parlist(counter - 1))
                     End If
                 Next
                 myscrol.Document = myfd
+                ' A topic with no paragraphs ends the read too.
+                Exit While
             End If
         End While
+        myreader.Close()
     End Sub
 End Class

@@ -365,6 +365,10 @@ Partial Public Class SpecHelp
             Case "Eff"
                 stg = 9
         End Select
+        ' A topic may lie far from the page shown, and each stage hides only some of the others.
+        For Each page As UIElement In {SpHelpCanvas1, SpHelpCanvas1Point1, SpHelpCanvas2, SpHelpCanvas3, SpHelpCanvas4, SpHelpCanvas5, SpHelpCanvas6, SpHelpCanvas7, SpHelpCanvas8}
+            page.Visibility = Windows.Visibility.Collapsed
+        Next
         SpHelpCanvas0.Visibility = Windows.Visibility.Collapsed
         HelpStages()
     End Sub

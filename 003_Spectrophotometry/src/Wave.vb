@@ -240,8 +240,8 @@ Public Class Wave
 
 
         ' Rotates about the path origin. For example, StartPoint (0, 0) and EndPoint (0, 100) give
-        ' Atan(0 / -100) = 0 and an angle of 90, which turns the x axis down toward EndPoint.
-        RotateT.Angle = 90 - Math.Atan((_StartPoint.X - _EndPoint.X) / (_StartPoint.Y - _EndPoint.Y)) * 180 / Math.PI
+        ' Atan2(0, 100) = 0 and an angle of 90, which turns the x axis down toward EndPoint.
+        RotateT.Angle = 90 - Math.Atan2(_EndPoint.X - _StartPoint.X, _EndPoint.Y - _StartPoint.Y) * 180 / Math.PI
         RotateT.CenterX = 0
         RotateT.CenterY = 0
         ' Scale comes before rotation, so any scale acts along the wave's own axes.
@@ -347,7 +347,7 @@ Public Class Wave
         Dim ScaleT As ScaleTransform = New ScaleTransform()
 
 
-        RotateT.Angle = 90 - Math.Atan((_StartPoint.X - _EndPoint.X) / (_StartPoint.Y - _EndPoint.Y)) * 180 / Math.PI
+        RotateT.Angle = 90 - Math.Atan2(_EndPoint.X - _StartPoint.X, _EndPoint.Y - _StartPoint.Y) * 180 / Math.PI
         RotateT.CenterX = 0
         RotateT.CenterY = 0
         tfGroup.Children.Add(ScaleT)

@@ -186,4 +186,81 @@ Public Class MarkupTests
             Assert.Contains(compared, Function(c) h.StartsWith(c))
         Next
     End Sub
+
+    ''' <summary>
+    ''' Next, Prev, Home and each tree item, from every stage where they can be used, run the
+    ''' Visibility lines of their handler and of HelpStages on the pages the markup starts with:
+    ''' afterwards the page of the new stage is the only one visible. A notch of the wheel runs one
+    ''' handler, so it moves one stage.
+    ''' </summary>
+    <Theory>
+    <InlineData("BeamSplitterHelp", "BeamSplitterHelp")>
+    <InlineData("DetectorHelp", "DetectorHelp")>
+    <InlineData("SlitHelp", "SlitHelp")>
+    <InlineData("SourceHelp", "SourceHelp")>
+    <InlineData("GratingHelp", "Grating")>
+    <InlineData("SpecHelp", "SpecHelp")>
+    <InlineData("SolutionHelp", "Solutions")>
+    Public Sub EveryStepShowsOnlyThePageOfItsStage(window As String, code As String)
+        Dim text = String.Concat(Directory.GetFiles(Src, code & "*.vb").Select(Function(f) IO.File.ReadAllText(f)))
+        Assert.True(Regex.Matches(text, "Handles (?:Me|MyBase)\.MouseWheel").Count <= 1)
+        Dim stages = Regex.Match(text, "stage\(\)\s*As String = \{([^}]*)\}").Groups(1).Value.Split(","c).Select(Function(s) CDbl(s.Trim())).ToList()
+        Dim body = Regex.Match(text, "Sub HelpStages\(\)(.*?)End Sub", RegexOptions.Singleline).Groups(1).Value
+        Dim marks = Regex.Matches(body, "^\s*(?:Case|(?:Else)?If stgstring =) ""?([\d.]+)""?(?: Then)?\s*$", RegexOptions.Multiline)
+        Dim cases As New Dictionary(Of Double, String)
+        For i = 0 To marks.Count - 1
+            Dim [end] = If(i + 1 < marks.Count, marks(i + 1).Index, body.Length)
+            cases(CDbl(marks(i).Groups(1).Value)) = body.Substring(marks(i).Index, [end] - marks(i).Index)
+        Next
+        Dim home = Regex.Match(text, "Sub Home_Click\(.*?End Sub", RegexOptions.Singleline).Value
+        Dim tree = Regex.Match(text, "Sub \w+_SelectedItemChanged\(.*?End Sub", RegexOptions.Singleline).Value
+        Dim named = XDocument.Load(Path.Combine(Src, window & ".xaml")).Descendants().
+            Select(Function(x) (x, name:=x.Attributes().FirstOrDefault(Function(a) a.Name.LocalName = "Name")?.Value)).
+            Where(Function(x) x.name IsNot Nothing AndAlso Regex.IsMatch(x.name, "^\w*Canvas\d+(Point1)?$")).ToList()
+        Dim pages = named.Select(Function(x) x.name).ToList()
+        Dim start = String.Join(",", named.Where(Function(x) x.x.Attribute("Visibility") Is Nothing).Select(Function(x) x.name))
+        ' A state is stg, whether Next and Prev are enabled, and the visible pages.
+        Dim toDo As New Queue(Of (stg As Double, nextOn As Boolean, prevOn As Boolean, shown As String))
+        Dim seen As New HashSet(Of String)
+        Dim [step] = Sub(state As (stg As Double, nextOn As Boolean, prevOn As Boolean, shown As String), before As String, stg As Double)
+                         Dim shown As New SortedSet(Of String)(state.shown.Split(","c).Where(Function(p) p <> ""))
+                         Dim lines = ""
+                         If Not cases.TryGetValue(stages(CInt(stg)), lines) Then Return
+                         For Each line In PageLines(before & lines, pages)
+                             If line.shown Then shown.Add(line.page) Else shown.Remove(line.page)
+                         Next
+                         Dim page = PageLines(lines, pages).LastOrDefault(Function(l) l.shown).page
+                         If page IsNot Nothing Then Assert.Equal(page, String.Join(",", shown))
+                         Dim jump = Regex.Match(lines, "\bstg = (\d+)")
+                         state = (If(jump.Success, CDbl(jump.Groups(1).Value), stg),
+                             Regex.Match(lines, "(?:Next1|\[Next\])\.IsEnabled = (\w+)").Groups(1).Value = "True",
+                             Regex.Match(lines, "Prev1?\.IsEnabled = (\w+)").Groups(1).Value = "True", String.Join(",", shown))
+                         If seen.Add(state.ToString()) Then toDo.Enqueue(state)
+                     End Sub
+        [step]((0, False, False, start), "", 0)
+        While toDo.Count > 0
+            Dim state = toDo.Dequeue()
+            If state.nextOn Then [step](state, "", state.stg + 1)
+            If state.prevOn Then [step](state, "", state.stg - 1)
+            [step](state, home, 0)
+            For Each target As Match In Regex.Matches(tree, "\bstg = (\d+)")
+                [step](state, tree, CDbl(target.Groups(1).Value))
+            Next
+        End While
+    End Sub
+
+    ''' <summary>
+    ''' The pages a piece of code shows or hides, in order; a For Each over a list of pages, or over
+    ''' the pages whose names start with a text, counts for each.
+    ''' </summary>
+    Private Shared Function PageLines(code As String, pages As List(Of String)) As List(Of (page As String, shown As Boolean))
+        Dim result As New List(Of (page As String, shown As Boolean))
+        For Each m As Match In Regex.Matches(code, "For Each (\w+) As \w+ In \{([^}]*)\}\s*\1\.Visibility = (\S+)|Name\.Substring\(0, \d+\) = ""(\w+)"" Then\s*\w+\.Visibility = (\S+)|(\w+)\.Visibility = (\S+)")
+            Dim value = m.Groups(3).Value & m.Groups(5).Value & m.Groups(7).Value
+            Dim names = If(m.Groups(2).Success, m.Groups(2).Value.Split(","c).Select(Function(n) n.Trim()),
+                If(m.Groups(4).Success, pages.Where(Function(n) n.StartsWith(m.Groups(4).Value)), {m.Groups(6).Value}))
+            result.AddRange(names.Where(Function(n) pages.Contains(n)).Select(Function(n) (n, value.EndsWith("Visible") OrElse value = "0")))
+        Next
+        Return result
+    End Function
 End Class
