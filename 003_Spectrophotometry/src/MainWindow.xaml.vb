@@ -112,7 +112,9 @@ Partial Class MainWindow
 
     Private Sub MoveIn(ByVal sender As Object)
         Dim appearStoryboard As New Storyboard
-        AddHandler appearStoryboard.Completed, AddressOf appearStoryboard_Completed
+        ' The Completed handler gets the element and its slot, so each storyboard places its own.
+        Dim slot As Double = sCounter
+        AddHandler appearStoryboard.Completed, Sub(clock, args) appearStoryboard_Completed(sender, slot)
 
         Dim y As New DoubleAnimation
         ' Slots are 50 px apart, so slot 3 lands at x = 150.
@@ -128,11 +130,11 @@ Partial Class MainWindow
         obj1 = sender
     End Sub
 
-    Private Sub appearStoryboard_Completed(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub appearStoryboard_Completed(ByVal sender As Object, ByVal slot As Double)
         ' Rests the element on the table. With the table top at 500 and a height of 120, Top
-        ' becomes 380. The Height lookup on obj1 is late-bound.
-        Canvas.SetTop(obj1, Canvas.GetTop(Table) - obj1.Height)
-        Canvas.SetLeft(obj1, Counter * 50)
+        ' becomes 380. The Height lookup on sender is late-bound.
+        Canvas.SetTop(sender, Canvas.GetTop(Table) - sender.Height)
+        Canvas.SetLeft(sender, slot * 50)
     End Sub
 
     Private Sub MainWindow_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Input.MouseButtonEventArgs) Handles Me.MouseDoubleClick
