@@ -314,16 +314,15 @@ Partial Public Class DetectorHelp
                     text = Replace(text, vbCrLf, " ")
                     my_paragraphs.Item(i - 1).Inlines.Add(text)
 
-                    ' After the last paragraph its text is also copied into Ref and the method
-                    ' returns, so the read stops there. The viewer already holds myflowDoc from
+                    ' After the last paragraph its text is also copied into Ref and the loop
+                    ' ends, so the read stops there. The viewer already holds myflowDoc from
                     ' earlier, so the added blocks still appear.
                     If i = Paragraphs Then
                         Ref.Text = text
                         text = ""
                         my_paragraphs.Item(i - 1).Inlines.Add(text)
                         myflowDoc.Blocks.Add(my_paragraphs.Item(i - 1))
-                        reader.Close()
-                        Return
+                        Exit While
                     End If
                     myflowDoc.Blocks.Add(my_paragraphs.Item(i - 1))
                 Next i

@@ -348,8 +348,7 @@ Partial Public Class GratingHelp
                         s = ""
                         oFPs(n - 1).Inlines.Add(s)
                         flowdoc.Blocks.Add(oFPs(n - 1))
-                        xmlReader1.Close()
-                        Exit Sub
+                        Exit While
                     Else
                         flowdoc.Blocks.Add(oFPs(n - 1))
                     End If

@@ -127,7 +127,6 @@ Partial Class MainWindow
         ' Completed handler therefore sets the final Top and Left itself.
         appearStoryboard.FillBehavior = System.Windows.Media.Animation.FillBehavior.Stop
         appearStoryboard.Begin()
-        obj1 = sender
     End Sub
 
     Private Sub appearStoryboard_Completed(ByVal sender As Object, ByVal slot As Double)

@@ -274,7 +274,7 @@ Public Class SlitHelp
                     ' markup as literal text.
                     s = Replace(s, (vbCrLf), " ") 'убираем не регулярных пробелов
                     usedPar(i - 1).Inlines.Add(s)
-                    ' After the last paragraph of the section the method returns, so nothing past
+                    ' After the last paragraph of the section the loop ends, so nothing past
                     ' the section is read, and that paragraph's text is also copied into Ref. With
                     ' a count of 3, the third paragraph ends the read.
                     If i = CDbl(PerParamNo) Then
@@ -282,8 +282,7 @@ Public Class SlitHelp
                         s = ""
                         usedPar(i - 1).Inlines.Add(s)
                         d.Blocks.Add(usedPar(i - 1))
-                        reader.Close()
-                        Exit Sub
+                        Exit While
                     End If
                     d.Blocks.Add(usedPar(i - 1))
                 Next

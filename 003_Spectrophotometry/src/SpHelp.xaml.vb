@@ -70,16 +70,15 @@ Partial Public Class SpecHelp
                     ' breaks.
                     temp = Replace(temp, vbCrLf, " ")
                     parlist(counter - 1).Inlines.Add(temp)
-                    ' The topic's last paragraph is also shown as the reference caption. Return
-                    ' stops reading, since this topic is complete and the viewer already holds
+                    ' The topic's last paragraph is also shown as the reference caption. Exit
+                    ' While stops reading, since this topic is complete and the viewer already holds
                     ' myfd.
                     If counter = pcount Then
                         Ref.Text = temp
                         temp = ""
                         parlist(counter - 1).Inlines.Add(temp)
                         myfd.Blocks.Add(parlist(counter - 1))
-                        myreader.Close()
-                        Return
+                        Exit While
                     Else
                         myfd.Blocks.Add(parlist(counter - 1))
                     End If
