@@ -1,1137 +1,334 @@
+Imports System.Xml
 Imports System.Windows
+Imports System.Windows.Controls
+Imports System.Windows.Documents
+Imports System.Windows.Input
+Imports System.Windows.Media
+Imports System.Windows.Markup
 Imports System.Windows.Media.Animation
-
-<Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
-<System.CodeDom.Compiler.GeneratedCode("PresentationBuildTasks", "4.0.0.0")>
+Imports System.IO
+Imports System.Windows.Threading
 Partial Public Class DetectorHelp
     Inherits System.Windows.Window
-    Implements System.Windows.Markup.IComponentConnector
 
-    Dim s As AnimControl.AnimControl
-    ''' <summary>
-    ''' Starts False. Nothing in this declaration resets it, so whatever sets it to True also has to
-    ''' set it back.
-    ''' </summary>
-    Dim isDragging As Boolean
+    Dim stage() As String = {0, 1, 2, 3, 4, 5}
+    Dim stg As Double = 0
+    Dim beg As New BeginStoryboard
+    Dim MousePosition As New Point
+    Dim CurrentPosition As New Point
+#Region "Animation Code"
+    Private Sub MainWindow_PreviewMouseDown(ByVal sender As Object, ByVal e As System.Windows.Input.MouseButtonEventArgs) Handles Me.PreviewMouseDown
+        ' The animation buttons are Paths or Borders inside an AnimControl, and their Tag names
+        ' the action.
+        If TypeOf e.Source Is AnimControl.AnimControl And (TypeOf e.OriginalSource Is Shapes.Path Or TypeOf e.OriginalSource Is Border) Then
+            Dim o As Object
+            If TryCast(e.OriginalSource, Shapes.Path) Is Nothing Then
+                o = TryCast(e.OriginalSource, Border)
+            Else
+                o = CType(e.OriginalSource, Shapes.Path)
+            End If
+            ' BeginStrb is a resource key in MainCanvas, and FindResource throws if the key is
+            ' missing.
+            beg = MainCanvas.FindResource(CType(e.Source, AnimControl.AnimControl).BeginStrb)
+            Select Case o.tag
+                Case "Start"
+                    ' s is set only on Start, so completion and progress go to the control last
+                    ' started.
+                    s = CType(e.Source, AnimControl.AnimControl)
+                    beg.Storyboard.Begin()
+                Case "Pause"
+                    beg.Storyboard.Pause()
+                Case "Resume"
+                    beg.Storyboard.Resume()
+                Case "Stop"
+                    beg.Storyboard.Stop()
+            End Select
+        End If
+    End Sub
+    Private Sub st_completed(ByVal sender As Object, ByVal e As System.EventArgs)
+        s.AnimComplete = True
+    End Sub
 
-    '''<summary>
-    '''g1 name field.
-    '''</summary>
-    Friend WithEvents g1 As System.Windows.Controls.Grid
-    
-    '''<summary>
-    '''MainCanvas name field.
-    '''</summary>
-    Friend WithEvents MainCanvas As System.Windows.Controls.Canvas
-    
-    '''<summary>
-    '''DetectorCanvas0 name field.
-    '''</summary>
-    Friend WithEvents DetectorCanvas0 As System.Windows.Controls.Canvas
-    
-    '''<summary>
-    '''Title0 name field.
-    '''</summary>
-    Friend WithEvents Title0 As System.Windows.Controls.TextBlock
-    
-    '''<summary>
-    '''SourceTreeView name field.
-    '''</summary>
-    Friend WithEvents SourceTreeView As System.Windows.Controls.TreeView
-    
-    '''<summary>
-    '''DetectorCanvas1 name field.
-    '''</summary>
-    Friend WithEvents DetectorCanvas1 As System.Windows.Controls.Canvas
-    
-    '''<summary>
-    '''DetectorCanvas1Help name field.
-    '''</summary>
-    Friend WithEvents DetectorCanvas1Help As System.Windows.Controls.TextBlock
-    
-    '''<summary>
-    '''Tube name field.
-    '''</summary>
-    Friend WithEvents Tube As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''Path1 name field.
-    '''</summary>
-    Friend WithEvents Path1 As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''ElectronPath1 name field.
-    '''</summary>
-    Friend WithEvents ElectronPath1 As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''transparentStop1 name field.
-    '''</summary>
-    Friend WithEvents transparentStop1 As System.Windows.Media.GradientStop
-    
-    '''<summary>
-    '''visibleStop1 name field.
-    '''</summary>
-    Friend WithEvents visibleStop1 As System.Windows.Media.GradientStop
-    
-    '''<summary>
-    '''ElectronPath2 name field.
-    '''</summary>
-    Friend WithEvents ElectronPath2 As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''transparentStop2 name field.
-    '''</summary>
-    Friend WithEvents transparentStop2 As System.Windows.Media.GradientStop
-    
-    '''<summary>
-    '''visibleStop2 name field.
-    '''</summary>
-    Friend WithEvents visibleStop2 As System.Windows.Media.GradientStop
-    
-    '''<summary>
-    '''ElectronPath3 name field.
-    '''</summary>
-    Friend WithEvents ElectronPath3 As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''transparentStop3 name field.
-    '''</summary>
-    Friend WithEvents transparentStop3 As System.Windows.Media.GradientStop
-    
-    '''<summary>
-    '''visibleStop3 name field.
-    '''</summary>
-    Friend WithEvents visibleStop3 As System.Windows.Media.GradientStop
-    
-    '''<summary>
-    '''ElectronPath4 name field.
-    '''</summary>
-    Friend WithEvents ElectronPath4 As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''transparentStop4 name field.
-    '''</summary>
-    Friend WithEvents transparentStop4 As System.Windows.Media.GradientStop
-    
-    '''<summary>
-    '''visibleStop4 name field.
-    '''</summary>
-    Friend WithEvents visibleStop4 As System.Windows.Media.GradientStop
-    
-    '''<summary>
-    '''ElectronPath5 name field.
-    '''</summary>
-    Friend WithEvents ElectronPath5 As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''lg5 name field.
-    '''</summary>
-    Friend WithEvents lg5 As System.Windows.Media.LinearGradientBrush
-    
-    '''<summary>
-    '''transparentStop5 name field.
-    '''</summary>
-    Friend WithEvents transparentStop5 As System.Windows.Media.GradientStop
-    
-    '''<summary>
-    '''visibleStop5 name field.
-    '''</summary>
-    Friend WithEvents visibleStop5 As System.Windows.Media.GradientStop
-    
-    '''<summary>
-    '''ElectronPath6 name field.
-    '''</summary>
-    Friend WithEvents ElectronPath6 As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''transparentStop6 name field.
-    '''</summary>
-    Friend WithEvents transparentStop6 As System.Windows.Media.GradientStop
-    
-    '''<summary>
-    '''visibleStop6 name field.
-    '''</summary>
-    Friend WithEvents visibleStop6 As System.Windows.Media.GradientStop
-    
-    '''<summary>
-    '''ElectronPath7 name field.
-    '''</summary>
-    Friend WithEvents ElectronPath7 As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''transparentStop7 name field.
-    '''</summary>
-    Friend WithEvents transparentStop7 As System.Windows.Media.GradientStop
-    
-    '''<summary>
-    '''visibleStop7 name field.
-    '''</summary>
-    Friend WithEvents visibleStop7 As System.Windows.Media.GradientStop
-    
-    '''<summary>
-    '''ElectronPath8 name field.
-    '''</summary>
-    Friend WithEvents ElectronPath8 As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''transparentStop8 name field.
-    '''</summary>
-    Friend WithEvents transparentStop8 As System.Windows.Media.GradientStop
-    
-    '''<summary>
-    '''visibleStop8 name field.
-    '''</summary>
-    Friend WithEvents visibleStop8 As System.Windows.Media.GradientStop
-    
-    '''<summary>
-    '''ElectronPath9 name field.
-    '''</summary>
-    Friend WithEvents ElectronPath9 As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''transparentStop9 name field.
-    '''</summary>
-    Friend WithEvents transparentStop9 As System.Windows.Media.GradientStop
-    
-    '''<summary>
-    '''visibleStop9 name field.
-    '''</summary>
-    Friend WithEvents visibleStop9 As System.Windows.Media.GradientStop
-    
-    '''<summary>
-    '''EntranceGrid name field.
-    '''</summary>
-    Friend WithEvents EntranceGrid As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''PhotoCathode name field.
-    '''</summary>
-    Friend WithEvents PhotoCathode As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''Dynode1 name field.
-    '''</summary>
-    Friend WithEvents Dynode1 As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''Dynode3 name field.
-    '''</summary>
-    Friend WithEvents Dynode3 As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''Dynode5 name field.
-    '''</summary>
-    Friend WithEvents Dynode5 As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''Dynode7 name field.
-    '''</summary>
-    Friend WithEvents Dynode7 As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''Dynode2 name field.
-    '''</summary>
-    Friend WithEvents Dynode2 As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''Dynode4 name field.
-    '''</summary>
-    Friend WithEvents Dynode4 As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''Dynode6 name field.
-    '''</summary>
-    Friend WithEvents Dynode6 As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''Anode name field.
-    '''</summary>
-    Friend WithEvents Anode As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''Cathode name field.
-    '''</summary>
-    Friend WithEvents Cathode As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''Cathode1 name field.
-    '''</summary>
-    Friend WithEvents Cathode1 As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''Balloon10 name field.
-    '''</summary>
-    Friend WithEvents Balloon10 As Balloon1.Balloon
-    
-    '''<summary>
-    '''Balloon11 name field.
-    '''</summary>
-    Friend WithEvents Balloon11 As Balloon1.Balloon
-    
-    '''<summary>
-    '''Balloon12 name field.
-    '''</summary>
-    Friend WithEvents Balloon12 As Balloon1.Balloon
-    
-    '''<summary>
-    '''Balloon13 name field.
-    '''</summary>
-    Friend WithEvents Balloon13 As Balloon1.Balloon
-    
-    '''<summary>
-    '''Balloon14 name field.
-    '''</summary>
-    Friend WithEvents Balloon14 As Balloon1.Balloon
-    
-    '''<summary>
-    '''Balloon15 name field.
-    '''</summary>
-    Friend WithEvents Balloon15 As Balloon1.Balloon
-    
-    '''<summary>
-    '''Balloon16 name field.
-    '''</summary>
-    Friend WithEvents Balloon16 As Balloon1.Balloon
-    
-    '''<summary>
-    '''Balloon17 name field.
-    '''</summary>
-    Friend WithEvents Balloon17 As Balloon1.Balloon
-    
-    '''<summary>
-    '''Photon name field.
-    '''</summary>
-    Friend WithEvents Photon As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''trans name field.
-    '''</summary>
-    Friend WithEvents trans As System.Windows.Media.TranslateTransform
-    
-    '''<summary>
-    '''DataGrid1 name field.
-    '''</summary>
-    Friend WithEvents DataGrid1 As System.Windows.Controls.DataGrid
-    
-    '''<summary>
-    '''Source name field.
-    '''</summary>
-    Friend WithEvents Source As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''Wire name field.
-    '''</summary>
-    Friend WithEvents Wire As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''Output name field.
-    '''</summary>
-    Friend WithEvents Output As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''SignalTransient name field.
-    '''</summary>
-    Friend WithEvents SignalTransient As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''TransientTransparentStop name field.
-    '''</summary>
-    Friend WithEvents TransientTransparentStop As System.Windows.Media.GradientStop
-    
-    '''<summary>
-    '''TransientVisibleStop name field.
-    '''</summary>
-    Friend WithEvents TransientVisibleStop As System.Windows.Media.GradientStop
-    
-    '''<summary>
-    '''AnimControl1 name field.
-    '''</summary>
-    Friend WithEvents AnimControl1 As AnimControl.AnimControl
-    
-    '''<summary>
-    '''DetectorCanvas2 name field.
-    '''</summary>
-    Friend WithEvents DetectorCanvas2 As System.Windows.Controls.Canvas
-    
-    '''<summary>
-    '''DetectorCanvas2Help name field.
-    '''</summary>
-    Friend WithEvents DetectorCanvas2Help As System.Windows.Controls.TextBlock
-    
-    '''<summary>
-    '''Tube2 name field.
-    '''</summary>
-    Friend WithEvents Tube2 As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''Path12 name field.
-    '''</summary>
-    Friend WithEvents Path12 As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''ElectronPath12 name field.
-    '''</summary>
-    Friend WithEvents ElectronPath12 As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''transparentStop12 name field.
-    '''</summary>
-    Friend WithEvents transparentStop12 As System.Windows.Media.GradientStop
-    
-    '''<summary>
-    '''visibleStop12 name field.
-    '''</summary>
-    Friend WithEvents visibleStop12 As System.Windows.Media.GradientStop
-    
-    '''<summary>
-    '''ElectronPath22 name field.
-    '''</summary>
-    Friend WithEvents ElectronPath22 As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''transparentStop22 name field.
-    '''</summary>
-    Friend WithEvents transparentStop22 As System.Windows.Media.GradientStop
-    
-    '''<summary>
-    '''visibleStop22 name field.
-    '''</summary>
-    Friend WithEvents visibleStop22 As System.Windows.Media.GradientStop
-    
-    '''<summary>
-    '''ElectronPath32 name field.
-    '''</summary>
-    Friend WithEvents ElectronPath32 As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''transparentStop32 name field.
-    '''</summary>
-    Friend WithEvents transparentStop32 As System.Windows.Media.GradientStop
-    
-    '''<summary>
-    '''visibleStop32 name field.
-    '''</summary>
-    Friend WithEvents visibleStop32 As System.Windows.Media.GradientStop
-    
-    '''<summary>
-    '''ElectronPath42 name field.
-    '''</summary>
-    Friend WithEvents ElectronPath42 As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''transparentStop42 name field.
-    '''</summary>
-    Friend WithEvents transparentStop42 As System.Windows.Media.GradientStop
-    
-    '''<summary>
-    '''visibleStop42 name field.
-    '''</summary>
-    Friend WithEvents visibleStop42 As System.Windows.Media.GradientStop
-    
-    '''<summary>
-    '''ElectronPath52 name field.
-    '''</summary>
-    Friend WithEvents ElectronPath52 As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''transparentStop52 name field.
-    '''</summary>
-    Friend WithEvents transparentStop52 As System.Windows.Media.GradientStop
-    
-    '''<summary>
-    '''visibleStop52 name field.
-    '''</summary>
-    Friend WithEvents visibleStop52 As System.Windows.Media.GradientStop
-    
-    '''<summary>
-    '''ElectronPath62 name field.
-    '''</summary>
-    Friend WithEvents ElectronPath62 As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''transparentStop62 name field.
-    '''</summary>
-    Friend WithEvents transparentStop62 As System.Windows.Media.GradientStop
-    
-    '''<summary>
-    '''visibleStop62 name field.
-    '''</summary>
-    Friend WithEvents visibleStop62 As System.Windows.Media.GradientStop
-    
-    '''<summary>
-    '''ElectronPath72 name field.
-    '''</summary>
-    Friend WithEvents ElectronPath72 As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''transparentStop72 name field.
-    '''</summary>
-    Friend WithEvents transparentStop72 As System.Windows.Media.GradientStop
-    
-    '''<summary>
-    '''visibleStop72 name field.
-    '''</summary>
-    Friend WithEvents visibleStop72 As System.Windows.Media.GradientStop
-    
-    '''<summary>
-    '''ElectronPath82 name field.
-    '''</summary>
-    Friend WithEvents ElectronPath82 As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''transparentStop82 name field.
-    '''</summary>
-    Friend WithEvents transparentStop82 As System.Windows.Media.GradientStop
-    
-    '''<summary>
-    '''visibleStop82 name field.
-    '''</summary>
-    Friend WithEvents visibleStop82 As System.Windows.Media.GradientStop
-    
-    '''<summary>
-    '''ElectronPath92 name field.
-    '''</summary>
-    Friend WithEvents ElectronPath92 As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''transparentStop92 name field.
-    '''</summary>
-    Friend WithEvents transparentStop92 As System.Windows.Media.GradientStop
-    
-    '''<summary>
-    '''visibleStop92 name field.
-    '''</summary>
-    Friend WithEvents visibleStop92 As System.Windows.Media.GradientStop
-    
-    '''<summary>
-    '''EntranceGrid2 name field.
-    '''</summary>
-    Friend WithEvents EntranceGrid2 As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''PhotoCathode2 name field.
-    '''</summary>
-    Friend WithEvents PhotoCathode2 As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''Dynode12 name field.
-    '''</summary>
-    Friend WithEvents Dynode12 As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''Dynode32 name field.
-    '''</summary>
-    Friend WithEvents Dynode32 As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''Dynode52 name field.
-    '''</summary>
-    Friend WithEvents Dynode52 As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''Dynode72 name field.
-    '''</summary>
-    Friend WithEvents Dynode72 As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''Dynode22 name field.
-    '''</summary>
-    Friend WithEvents Dynode22 As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''Dynode42 name field.
-    '''</summary>
-    Friend WithEvents Dynode42 As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''Dynode62 name field.
-    '''</summary>
-    Friend WithEvents Dynode62 As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''Anode2 name field.
-    '''</summary>
-    Friend WithEvents Anode2 As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''Cathode2 name field.
-    '''</summary>
-    Friend WithEvents Cathode2 As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''Cathode12 name field.
-    '''</summary>
-    Friend WithEvents Cathode12 As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''Balloon21 name field.
-    '''</summary>
-    Friend WithEvents Balloon21 As Balloon1.Balloon
-    
-    '''<summary>
-    '''Balloon22 name field.
-    '''</summary>
-    Friend WithEvents Balloon22 As Balloon1.Balloon
-    
-    '''<summary>
-    '''Balloon23 name field.
-    '''</summary>
-    Friend WithEvents Balloon23 As Balloon1.Balloon
-    
-    '''<summary>
-    '''Balloon24 name field.
-    '''</summary>
-    Friend WithEvents Balloon24 As Balloon1.Balloon
-    
-    '''<summary>
-    '''Balloon25 name field.
-    '''</summary>
-    Friend WithEvents Balloon25 As Balloon1.Balloon
-    
-    '''<summary>
-    '''Balloon27 name field.
-    '''</summary>
-    Friend WithEvents Balloon27 As Balloon1.Balloon
-    
-    '''<summary>
-    '''Balloon28 name field.
-    '''</summary>
-    Friend WithEvents Balloon28 As Balloon1.Balloon
-    
-    '''<summary>
-    '''Balloon29 name field.
-    '''</summary>
-    Friend WithEvents Balloon29 As Balloon1.Balloon
-    
-    '''<summary>
-    '''Photon2 name field.
-    '''</summary>
-    Friend WithEvents Photon2 As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''trans2 name field.
-    '''</summary>
-    Friend WithEvents trans2 As System.Windows.Media.TranslateTransform
-    
-    '''<summary>
-    '''YellowBeam22 name field.
-    '''</summary>
-    Friend WithEvents YellowBeam22 As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''BeamtransparentStop2 name field.
-    '''</summary>
-    Friend WithEvents BeamtransparentStop2 As System.Windows.Media.GradientStop
-    
-    '''<summary>
-    '''BeamvisibleStop2 name field.
-    '''</summary>
-    Friend WithEvents BeamvisibleStop2 As System.Windows.Media.GradientStop
-    
-    '''<summary>
-    '''Source2 name field.
-    '''</summary>
-    Friend WithEvents Source2 As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''Wire2 name field.
-    '''</summary>
-    Friend WithEvents Wire2 As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''Output2 name field.
-    '''</summary>
-    Friend WithEvents Output2 As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''SignalSteady name field.
-    '''</summary>
-    Friend WithEvents SignalSteady As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''SignalSteadyTransparentStop2 name field.
-    '''</summary>
-    Friend WithEvents SignalSteadyTransparentStop2 As System.Windows.Media.GradientStop
-    
-    '''<summary>
-    '''SignalSteadyVisibleStop2 name field.
-    '''</summary>
-    Friend WithEvents SignalSteadyVisibleStop2 As System.Windows.Media.GradientStop
-    
-    '''<summary>
-    '''AnimControl2 name field.
-    '''</summary>
-    Friend WithEvents AnimControl2 As AnimControl.AnimControl
-    
-    '''<summary>
-    '''DetectorCanvas3 name field.
-    '''</summary>
-    Friend WithEvents DetectorCanvas3 As System.Windows.Controls.Canvas
-    
-    '''<summary>
-    '''DetectorCanvas3Help name field.
-    '''</summary>
-    Friend WithEvents DetectorCanvas3Help As System.Windows.Controls.TextBlock
-    
-    '''<summary>
-    '''Tube3 name field.
-    '''</summary>
-    Friend WithEvents Tube3 As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''LightBeam name field.
-    '''</summary>
-    Friend WithEvents LightBeam As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''LightTransparentStop3 name field.
-    '''</summary>
-    Friend WithEvents LightTransparentStop3 As System.Windows.Media.GradientStop
-    
-    '''<summary>
-    '''LightVisibleStop3 name field.
-    '''</summary>
-    Friend WithEvents LightVisibleStop3 As System.Windows.Media.GradientStop
-    
-    '''<summary>
-    '''Electron1 name field.
-    '''</summary>
-    Friend WithEvents Electron1 As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''Electron2 name field.
-    '''</summary>
-    Friend WithEvents Electron2 As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''Electron3 name field.
-    '''</summary>
-    Friend WithEvents Electron3 As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''Electron4 name field.
-    '''</summary>
-    Friend WithEvents Electron4 As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''Electron5 name field.
-    '''</summary>
-    Friend WithEvents Electron5 As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''Electron6 name field.
-    '''</summary>
-    Friend WithEvents Electron6 As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''Anode3 name field.
-    '''</summary>
-    Friend WithEvents Anode3 As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''Cathode3 name field.
-    '''</summary>
-    Friend WithEvents Cathode3 As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''Wire1 name field.
-    '''</summary>
-    Friend WithEvents Wire1 As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''Res6 name field.
-    '''</summary>
-    Friend WithEvents Res6 As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''Wire3 name field.
-    '''</summary>
-    Friend WithEvents Wire3 As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''Meter name field.
-    '''</summary>
-    Friend WithEvents Meter As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''MeterNeedle name field.
-    '''</summary>
-    Friend WithEvents MeterNeedle As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''RTMeterNeedle name field.
-    '''</summary>
-    Friend WithEvents RTMeterNeedle As System.Windows.Media.RotateTransform
-    
-    '''<summary>
-    '''Balloon31 name field.
-    '''</summary>
-    Friend WithEvents Balloon31 As Balloon1.Balloon
-    
-    '''<summary>
-    '''Balloon32 name field.
-    '''</summary>
-    Friend WithEvents Balloon32 As Balloon1.Balloon
-    
-    '''<summary>
-    '''Balloon33 name field.
-    '''</summary>
-    Friend WithEvents Balloon33 As Balloon1.Balloon
-    
-    '''<summary>
-    '''AnimControl3 name field.
-    '''</summary>
-    Friend WithEvents AnimControl3 As AnimControl.AnimControl
-    
-    '''<summary>
-    '''DetectorCanvas4 name field.
-    '''</summary>
-    Friend WithEvents DetectorCanvas4 As System.Windows.Controls.Canvas
-    
-    '''<summary>
-    '''DetectorCanvas4Help name field.
-    '''</summary>
-    Friend WithEvents DetectorCanvas4Help As System.Windows.Controls.TextBlock
-    
-    '''<summary>
-    '''NLayer name field.
-    '''</summary>
-    Friend WithEvents NLayer As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''PLayer name field.
-    '''</summary>
-    Friend WithEvents PLayer As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''InsulationLayer name field.
-    '''</summary>
-    Friend WithEvents InsulationLayer As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''DepletionLayer name field.
-    '''</summary>
-    Friend WithEvents DepletionLayer As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''NPlusLayer name field.
-    '''</summary>
-    Friend WithEvents NPlusLayer As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''Cathode4 name field.
-    '''</summary>
-    Friend WithEvents Cathode4 As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''PJunction name field.
-    '''</summary>
-    Friend WithEvents PJunction As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''Electron name field.
-    '''</summary>
-    Friend WithEvents Electron As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''Hole name field.
-    '''</summary>
-    Friend WithEvents Hole As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''Wire4 name field.
-    '''</summary>
-    Friend WithEvents Wire4 As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''PowerSupply4 name field.
-    '''</summary>
-    Friend WithEvents PowerSupply4 As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''supplyText4 name field.
-    '''</summary>
-    Friend WithEvents supplyText4 As System.Windows.Controls.TextBlock
-    
-    '''<summary>
-    '''Beam4 name field.
-    '''</summary>
-    Friend WithEvents Beam4 As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''Meter4 name field.
-    '''</summary>
-    Friend WithEvents Meter4 As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''MeterNeedle4 name field.
-    '''</summary>
-    Friend WithEvents MeterNeedle4 As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''RTMeterNeedle4 name field.
-    '''</summary>
-    Friend WithEvents RTMeterNeedle4 As System.Windows.Media.RotateTransform
-    
-    '''<summary>
-    '''Photon41 name field.
-    '''</summary>
-    Friend WithEvents Photon41 As Photon
-    
-    '''<summary>
-    '''Photon42 name field.
-    '''</summary>
-    Friend WithEvents Photon42 As Photon
-    
-    '''<summary>
-    '''Source4 name field.
-    '''</summary>
-    Friend WithEvents Source4 As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''Balloon41 name field.
-    '''</summary>
-    Friend WithEvents Balloon41 As Balloon1.Balloon
-    
-    '''<summary>
-    '''Balloon42 name field.
-    '''</summary>
-    Friend WithEvents Balloon42 As Balloon1.Balloon
-    
-    '''<summary>
-    '''Balloon43 name field.
-    '''</summary>
-    Friend WithEvents Balloon43 As Balloon1.Balloon
-    
-    '''<summary>
-    '''Balloon44 name field.
-    '''</summary>
-    Friend WithEvents Balloon44 As Balloon1.Balloon
-    
-    '''<summary>
-    '''Balloon45 name field.
-    '''</summary>
-    Friend WithEvents Balloon45 As Balloon1.Balloon
-    
-    '''<summary>
-    '''Balloon46 name field.
-    '''</summary>
-    Friend WithEvents Balloon46 As Balloon1.Balloon
-    
-    '''<summary>
-    '''AnimControl4 name field.
-    '''</summary>
-    Friend WithEvents AnimControl4 As AnimControl.AnimControl
-    
-    '''<summary>
-    '''DetectorCanvas5 name field.
-    '''</summary>
-    Friend WithEvents DetectorCanvas5 As System.Windows.Controls.Canvas
-    
-    '''<summary>
-    '''DetectorCanvas5Help name field.
-    '''</summary>
-    Friend WithEvents DetectorCanvas5Help As System.Windows.Controls.TextBlock
-    
-    '''<summary>
-    '''NLayer5 name field.
-    '''</summary>
-    Friend WithEvents NLayer5 As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''DepletionLayer50 name field.
-    '''</summary>
-    Friend WithEvents DepletionLayer50 As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''DepletionLayer51 name field.
-    '''</summary>
-    Friend WithEvents DepletionLayer51 As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''DepletionLayer52 name field.
-    '''</summary>
-    Friend WithEvents DepletionLayer52 As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''DepletionLayer53 name field.
-    '''</summary>
-    Friend WithEvents DepletionLayer53 As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''DepletionLayer54 name field.
-    '''</summary>
-    Friend WithEvents DepletionLayer54 As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''DepletionLayer55 name field.
-    '''</summary>
-    Friend WithEvents DepletionLayer55 As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''DepletionLayer56 name field.
-    '''</summary>
-    Friend WithEvents DepletionLayer56 As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''DepletionLayer57 name field.
-    '''</summary>
-    Friend WithEvents DepletionLayer57 As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''DepletionLayer58 name field.
-    '''</summary>
-    Friend WithEvents DepletionLayer58 As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''PLayer50 name field.
-    '''</summary>
-    Friend WithEvents PLayer50 As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''PLayer51 name field.
-    '''</summary>
-    Friend WithEvents PLayer51 As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''PLayer52 name field.
-    '''</summary>
-    Friend WithEvents PLayer52 As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''PLayer53 name field.
-    '''</summary>
-    Friend WithEvents PLayer53 As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''PLayer54 name field.
-    '''</summary>
-    Friend WithEvents PLayer54 As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''PLayer56 name field.
-    '''</summary>
-    Friend WithEvents PLayer56 As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''PLayer57 name field.
-    '''</summary>
-    Friend WithEvents PLayer57 As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''PLayer58 name field.
-    '''</summary>
-    Friend WithEvents PLayer58 As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''PLayer59 name field.
-    '''</summary>
-    Friend WithEvents PLayer59 As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''InsulationLayer5 name field.
-    '''</summary>
-    Friend WithEvents InsulationLayer5 As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''NPlusLayer51 name field.
-    '''</summary>
-    Friend WithEvents NPlusLayer51 As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''Cathode51 name field.
-    '''</summary>
-    Friend WithEvents Cathode51 As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''NLayer555 name field.
-    '''</summary>
-    Friend WithEvents NLayer555 As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''Anode555 name field.
-    '''</summary>
-    Friend WithEvents Anode555 As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''AnodeConnections name field.
-    '''</summary>
-    Friend WithEvents AnodeConnections As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''CathodeConnection name field.
-    '''</summary>
-    Friend WithEvents CathodeConnection As System.Windows.Shapes.Path
-    
-    '''<summary>
-    '''Balloon51 name field.
-    '''</summary>
-    Friend WithEvents Balloon51 As Balloon1.Balloon
-    
-    '''<summary>
-    '''Balloon52 name field.
-    '''</summary>
-    Friend WithEvents Balloon52 As Balloon1.Balloon
-    
-    '''<summary>
-    '''Balloon53 name field.
-    '''</summary>
-    Friend WithEvents Balloon53 As Balloon1.Balloon
-    
-    '''<summary>
-    '''Balloon54 name field.
-    '''</summary>
-    Friend WithEvents Balloon54 As Balloon1.Balloon
-    
-    '''<summary>
-    '''Balloon55 name field.
-    '''</summary>
-    Friend WithEvents Balloon55 As Balloon1.Balloon
-    
-    '''<summary>
-    '''Balloon56 name field.
-    '''</summary>
-    Friend WithEvents Balloon56 As Balloon1.Balloon
-    
-    '''<summary>
-    '''Next1 name field.
-    '''</summary>
-    Friend WithEvents Next1 As System.Windows.Controls.Button
-    
-    '''<summary>
-    '''Prev name field.
-    '''</summary>
-    Friend WithEvents Prev As System.Windows.Controls.Button
-    
-    '''<summary>
-    '''Home name field.
-    '''</summary>
-    Friend WithEvents Home As System.Windows.Controls.Button
-    
-    '''<summary>
-    '''DetectorHelpCanvas1F1 name field.
-    '''</summary>
-    Friend WithEvents DetectorHelpCanvas1F1 As System.Windows.Controls.Primitives.Popup
-    
-    '''<summary>
-    '''DetHelpGrid1 name field.
-    '''</summary>
-    Friend WithEvents DetHelpGrid1 As System.Windows.Controls.Grid
-    
-    '''<summary>
-    '''Ref name field.
-    '''</summary>
-    Friend WithEvents Ref As System.Windows.Controls.TextBlock
-    
-    '''<summary>
-    '''CloseDetectorHelpCanvas1F1 name field.
-    '''</summary>
-    Friend WithEvents CloseDetectorHelpCanvas1F1 As System.Windows.Controls.TextBlock
-    
-    ''' <summary>
-    ''' Starts False like every Boolean field. Unlike the fields above it, it does not match any
-    ''' element name in the window's markup.
-    ''' </summary>
-    Private _contentLoaded As Boolean
+    Private Sub st_CurrentTimeInvalidated(ByVal sender As Object, ByVal e As System.EventArgs)
+        Dim c As Clock = CType(sender, Clock)
+        ' CurrentProgress has no value while the clock is inactive. Otherwise it runs from 0 to 1.
+        If c.CurrentProgress.HasValue Then
+            s.Progress = CDbl(c.CurrentProgress)
+        End If
+    End Sub
+
+    Private Sub MainWindow_PreviewMouseUp(ByVal sender As Object, ByVal e As System.Windows.Input.MouseButtonEventArgs) Handles Me.PreviewMouseUp
+        If TypeOf e.OriginalSource Is Grid Then
+        ElseIf TypeOf e.OriginalSource Is Primitives.Thumb And TypeOf e.Source Is AnimControl.AnimControl Then
+            ' The new speed is applied when the slider thumb is released, not while it is dragged.
+            Dim beg1 As BeginStoryboard = MainCanvas.FindResource(CType(e.Source, AnimControl.AnimControl).BeginStrb)
+            beg1.Storyboard.SpeedRatio = CType(e.Source, AnimControl.AnimControl).Speed
+        Else
+        End If
+    End Sub
+
+    Private Sub MainWindow_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Input.KeyEventArgs) Handles Me.KeyDown
+        If (e.Key = Key.F1) AndAlso stg > 0 Then
+            ' The section is that of the canvas the stage shows (see HelpStages): stage 1 gives
+            ' "DetectorCanvas3Help". Stage 0 is the overview and has no F1 help.
+            Dim f1 As String = "DetectorCanvas" + LTrim(Choose(stg, 3, 1, 2, 4, 5)) + "Help"
+            SelectHelpDoc(f1)
+            DetectorHelpCanvas1F1.IsOpen = True
+        End If
+        If e.Key = Key.Space Then
+            If Next1.IsEnabled Then
+                Next_Click(sender, e)
+            End If
+        End If
+    End Sub
+
+
+
+#End Region
+    Public Sub New()
+        ' Initialize component
+        InitializeComponent()
+        ' The potential rises 90 V per stage: dynode 9 is at 9 × 90 = 810 V and the anode at 10 ×
+        ' 90 = 900 V.
+        Dim Items As New List(Of Potentials)
+        Items.Add(New Potentials("Cathode", "0 V"))
+        Items.Add(New Potentials("Dynode 1", 90))
+        Items.Add(New Potentials("Dynode 2", 180))
+        Items.Add(New Potentials("Dynode 3", 270))
+        Items.Add(New Potentials("Dynode 4", 360))
+        Items.Add(New Potentials("Dynode 5", 450))
+        Items.Add(New Potentials("Dynode 6", 540))
+        Items.Add(New Potentials("Dynode 7", 630))
+        Items.Add(New Potentials("Dynode 8", 720))
+        Items.Add(New Potentials("Dynode 9", 810))
+        Items.Add(New Potentials("Anode", "900 V"))
+        Me.DataGrid1.ItemsSource = Items
+        HelpStages()
+    End Sub
+
+    Private Sub Next_Click(ByVal sender As Object, ByVal e As System.Windows.RoutedEventArgs) Handles Next1.Click
+        stg += 1
+        HelpStages()
+    End Sub
+
+
+    Private Sub HelpStages()
+        ' The help popup closes on every stage change so it never shows text from another stage.
+        DetectorHelpCanvas1F1.IsOpen = False
+        ' The stage array holds each index as text, and the numeric cases match it after
+        ' conversion. Stage order differs from canvas numbering: 1 shows canvas 3, 2 shows canvas
+        ' 1, 3 shows canvas 2, 4 and 5 show their own numbers.
+        Select Case stage(stg)
+            Case 0
+                ' Clearing the selection lets the same tree entry raise SelectedItemChanged again
+                ' when picked next time.
+                Dim item As TreeViewItem = CType(SourceTreeView.SelectedItem, TreeViewItem)
+                If item IsNot Nothing Then item.IsSelected = False
+                DetectorCanvas0.Visibility = Windows.Visibility.Visible
+                DetectorCanvas1.Visibility = Windows.Visibility.Hidden
+                DetectorCanvas2.Visibility = Windows.Visibility.Hidden
+                DetectorCanvas3.Visibility = Windows.Visibility.Hidden
+                DetectorCanvas4.Visibility = Windows.Visibility.Hidden
+                Prev.IsEnabled = False
+                Next1.IsEnabled = True
+
+            Case 1
+                DetectorCanvas0.Visibility = Windows.Visibility.Hidden
+                DetectorCanvas1.Visibility = Windows.Visibility.Hidden
+                DetectorCanvas2.Visibility = Windows.Visibility.Hidden
+                DetectorCanvas3.Visibility = Windows.Visibility.Visible
+                DetectorCanvas4.Visibility = Windows.Visibility.Hidden
+                Prev.IsEnabled = True
+                Next1.IsEnabled = True
+            Case 2
+                DetectorCanvas1.Visibility = Windows.Visibility.Visible
+                DetectorCanvas2.Visibility = Windows.Visibility.Hidden
+                DetectorCanvas3.Visibility = Windows.Visibility.Hidden
+                DetectorCanvas4.Visibility = Windows.Visibility.Hidden
+                Prev.IsEnabled = True
+                Next1.IsEnabled = True
+            Case 3
+                DetectorCanvas1.Visibility = Windows.Visibility.Hidden
+                DetectorCanvas2.Visibility = Windows.Visibility.Visible
+                DetectorCanvas3.Visibility = Windows.Visibility.Hidden
+                DetectorCanvas4.Visibility = Windows.Visibility.Hidden
+                Prev.IsEnabled = True
+                Next1.IsEnabled = True
+            Case 4
+                DetectorCanvas5.Visibility = Windows.Visibility.Hidden
+                DetectorCanvas2.Visibility = Windows.Visibility.Hidden
+                DetectorCanvas3.Visibility = Windows.Visibility.Hidden
+                DetectorCanvas4.Visibility = Windows.Visibility.Visible
+                Prev.IsEnabled = True
+                Next1.IsEnabled = True
+            Case 5
+                DetectorCanvas4.Visibility = Windows.Visibility.Hidden
+                DetectorCanvas5.Visibility = Windows.Visibility.Visible
+                Prev.IsEnabled = True
+                Next1.IsEnabled = False
+        End Select
+    End Sub
+    Private Sub Prev_Click(ByVal sender As Object, ByVal e As System.Windows.RoutedEventArgs) Handles Prev.Click
+        stg -= 1
+        HelpStages()
+    End Sub
+    Private Sub MainWindow_PreviewKeyDown(ByVal sender As Object, ByVal e As System.Windows.Input.KeyEventArgs) Handles MyBase.PreviewKeyDown
+        ' Marking the key handled stops KeyDown from also treating the Space as Next. Only the
+        ' left Shift key is checked.
+        If Input.Keyboard.IsKeyDown(Key.LeftShift) And Input.Keyboard.IsKeyDown(Key.Space) Then
+            If Prev.IsEnabled Then
+                Prev_Click(sender, e)
+            End If
+            e.Handled = True
+        End If
+    End Sub
+    Private Sub Home_Click(ByVal sender As Object, ByVal e As System.Windows.RoutedEventArgs) Handles Home.Click
+        ' Case 0 leaves canvas 5 untouched, so Home hides every canvas first.
+        DetectorCanvas1.Visibility = Windows.Visibility.Hidden
+        DetectorCanvas2.Visibility = Windows.Visibility.Hidden
+        DetectorCanvas3.Visibility = Windows.Visibility.Hidden
+        DetectorCanvas4.Visibility = Windows.Visibility.Hidden
+        DetectorCanvas5.Visibility = Windows.Visibility.Hidden
+        stg = 0
+        HelpStages()
+    End Sub
+
+    Private Sub SourceTreeView_SelectedItemChanged(ByVal sender As Object, ByVal e As System.Windows.RoutedPropertyChangedEventArgs(Of Object)) Handles SourceTreeView.SelectedItemChanged
+        Dim item As TreeViewItem = CType(e.NewValue, TreeViewItem)
+        ' NewValue is Nothing when the selection is cleared at stage 0, so nothing changes then.
+        If item Is Nothing Then Return
+        ' These headers must match the tree items exactly, spelling included. An unmatched header
+        ' keeps the current stage.
+        Select Case CStr(item.Header)
+            Case "Photo Tube"
+                stg = 1
+            Case "Photomultiplier (photon reponse)"
+                stg = 2
+            Case "Photomultiplier (steady reponse)"
+                stg = 3
+            Case "Photodiode"
+                stg = 4
+            Case "Photodiode Array"
+                stg = 5
+        End Select
+        ' A topic may lie far from the page shown, and each stage hides only some of the others.
+        For Each page As UIElement In {DetectorCanvas1, DetectorCanvas2, DetectorCanvas3, DetectorCanvas4, DetectorCanvas5}
+            page.Visibility = Windows.Visibility.Hidden
+        Next
+        ' Only stage 1 hides the overview canvas, so it is hidden here for a jump to stages 2 to 5.
+        DetectorCanvas0.Visibility = Windows.Visibility.Hidden
+        HelpStages()
+    End Sub
+
+    Private Sub DetectorHelp_MouseWheel(ByVal sender As Object, ByVal e As System.Windows.Input.MouseWheelEventArgs) Handles MyBase.MouseWheel
+        ' Only single notches of 120 move a stage, and only while the matching button is enabled,
+        ' which keeps stg within 0 to 5.
+        If e.Delta = -120 And Next1.IsEnabled Then stg += 1
+        If e.Delta = 120 And Prev.IsEnabled Then stg -= 1
+        HelpStages()
+    End Sub
+
+#Region "Drag Pane"
+    Private Sub DetectorHelpCanvas1F1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Input.MouseButtonEventArgs) Handles DetectorHelpCanvas1F1.MouseDown
+        ' Drag start: MouseMove keeps this point of the popup under the cursor. The capture spans
+        ' the popup's subtree, so X still gets its own mouse-up.
+        MousePosition = e.GetPosition(DetectorHelpCanvas1F1.Child)
+        Mouse.Capture(DetectorHelpCanvas1F1.Child, CaptureMode.SubTree)
+        isDragging = True
+    End Sub
+
+    Private Sub DetectorHelpCanvas1F1_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Input.MouseEventArgs) Handles DetectorHelpCanvas1F1.MouseMove
+        If isDragging Then
+            CurrentPosition = e.GetPosition(g1)
+            ' The offset is the cursor position in g1 minus the grab point held in MousePosition.
+            CType(sender, System.Windows.Controls.Primitives.Popup).HorizontalOffset = CurrentPosition.X - MousePosition.X
+            CType(sender, System.Windows.Controls.Primitives.Popup).VerticalOffset = CurrentPosition.Y - MousePosition.Y
+        End If
+    End Sub
+
+    Private Sub DetectorHelpCanvas1F1_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Input.MouseButtonEventArgs) Handles DetectorHelpCanvas1F1.MouseUp
+        DetectorHelpCanvas1F1.Child.ReleaseMouseCapture()
+        isDragging = False
+    End Sub
+
+    Private Sub CloseMonochromatorHelpCanvas1F1_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Input.MouseButtonEventArgs) Handles CloseDetectorHelpCanvas1F1.MouseUp
+        DetectorHelpCanvas1F1.IsOpen = False
+    End Sub
+#End Region
+
+    Private Sub MonochromatorCanvas1Help_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Input.MouseButtonEventArgs) Handles DetectorCanvas1Help.MouseUp, DetectorCanvas2Help.MouseUp, DetectorCanvas3Help.MouseUp, DetectorCanvas4Help.MouseUp, DetectorCanvas5Help.MouseUp
+        ' The TextBlock name is used as the XML element name, so every help TextBlock must be
+        ' named after an element in DetectorHelp.xml.
+        Dim s As String = CType(sender, TextBlock).Name
+        SelectHelpDoc(s)
+        DetectorHelpCanvas1F1.IsOpen = True
+    End Sub
+
+    Private Sub SelectHelpDoc(ByVal nam As String)
+        ' The grid keeps two fixed children, and index 2 is the viewer from the previous call, so
+        ' only one viewer is ever shown.
+        If DetHelpGrid1.Children.Count > 2 Then DetHelpGrid1.Children.RemoveAt(2)
+        Dim myFDSV As New FlowDocumentScrollViewer
+        Dim myflowDoc As New FlowDocument
+        myFDSV.VerticalAlignment = VerticalAlignment.Top
+        myFDSV.VerticalScrollBarVisibility = ScrollBarVisibility.Auto
+        myflowDoc.FontFamily = New System.Windows.Media.FontFamily("Times New Roman")
+        myFDSV.Document = myflowDoc
+        DetHelpGrid1.Children.Add(myFDSV)
+
+        Dim my_paragraphs As List(Of Paragraph) = New List(Of Paragraph)
+        ' The relative path is resolved against the current directory. With no resolver, external
+        ' entities are not fetched.
+        Dim reader As XmlReader = New XmlTextReader("DetectorHelp.xml") With {.XmlResolver = Nothing}
+        Dim f As FlowDocument = New FlowDocument
+        While (reader.Read())
+            If (reader.NodeType = XmlNodeType.Element) Then
+                ' The help element carries the paragraph count as its first attribute.
+                reader.ReadToFollowing(nam)
+                Dim Paragraphs As String = reader.GetAttribute(0)
+                For i As Int16 = 1 To CType(Paragraphs, Short)
+                    ' Development of paragraphs
+                    Dim myparagraph As Paragraph = New Paragraph
+                    my_paragraphs.Add(myparagraph)
+                    reader.ReadToFollowing("Paragraph")
+                    ' Paragraph attributes are read by position, so their XML order matters: 0
+                    ' colour, 1 font weight, 2 alignment, 3 font size.
+                    Dim FirstDescription As String = reader.GetAttribute(0)
+                    my_paragraphs.Item(i - 1).Foreground = New SolidColorBrush(CType(ColorConverter.ConvertFromString(FirstDescription), Color))
+                    ' The integer maps to TextAlignment: 0 Left, 1 Right, 2 Center, 3 Justify.
+                    my_paragraphs.Item(i - 1).TextAlignment = CInt(reader.GetAttribute(2))
+                    my_paragraphs.Item(i - 1).FontSize = CDbl(reader.GetAttribute(3))
+                    my_paragraphs.Item(i - 1).FontWeight = CType((New FontWeightConverter).ConvertFromString(reader.GetAttribute(1)), FontWeight)
+                    my_paragraphs.Item(i - 1).Margin = New Thickness(0)
+                    my_paragraphs.Item(i - 1).TextIndent = 3
+                    ' With MaxHeight, lines are at least 18 units tall and grow for taller
+                    ' inlines.
+                    my_paragraphs.Item(i - 1).LineStackingStrategy = LineStackingStrategy.MaxHeight
+                    my_paragraphs.Item(i - 1).LineHeight = 18
+
+                    ' ReadInnerXml returns child markup as literal text and moves the reader past
+                    ' this paragraph, ready for the next ReadToFollowing.
+                    Dim text As String = reader.ReadInnerXml().ToString()
+                    ' Line breaks inside the XML text become spaces so the paragraph reflows to
+                    ' the popup width.
+                    text = Replace(text, vbCrLf, " ")
+                    my_paragraphs.Item(i - 1).Inlines.Add(text)
+
+                    ' After the last paragraph its text is also copied into Ref and the loop
+                    ' ends, so the read stops there. The viewer already holds myflowDoc from
+                    ' earlier, so the added blocks still appear.
+                    If i = Paragraphs Then
+                        Ref.Text = text
+                        text = ""
+                        my_paragraphs.Item(i - 1).Inlines.Add(text)
+                        myflowDoc.Blocks.Add(my_paragraphs.Item(i - 1))
+                        Exit While
+                    End If
+                    myflowDoc.Blocks.Add(my_paragraphs.Item(i - 1))
+                Next i
+                myFDSV.Document = myflowDoc
+            End If
+        End While
+        reader.Close()
+    End Sub
 End Class

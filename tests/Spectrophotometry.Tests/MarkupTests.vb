@@ -37,10 +37,10 @@ Public Class MarkupTests
 
     <Theory>
     <InlineData("SlitHelp", "SlitHelp.Designer.vb")>
-    <InlineData("SolutionHelp", "Solutions.xaml.designer.vb")>
-    <InlineData("SpecHelp", "SpecHelp.4.xaml.vb")>
-    <InlineData("DetectorHelp", "Detector_HelpDetector_Help.xaml.vb")>
-    <InlineData("GratingHelp", "GratingHelp.5.xaml.vb")>
+    <InlineData("SolutionHelp", "SolutionHelp.Designer.vb")>
+    <InlineData("SpecHelp", "SpecHelp.Connect.vb")>
+    <InlineData("DetectorHelp", "DetectorHelp.Connect.vb")>
+    <InlineData("GratingHelp", "GratingHelp.Connect.vb")>
     Public Sub MarkupGivesTheIdsOfTheKeptConnector(window As String, connector As String)
         Dim generated = Directory.GetFiles(Path.Combine(Src, "obj"), window & ".g.vb", SearchOption.AllDirectories).
             OrderBy(Function(f) IO.File.GetLastWriteTime(f)).Last()
@@ -54,10 +54,10 @@ Public Class MarkupTests
     ''' </summary>
     <Theory>
     <InlineData("SlitHelp", "SlitCanvas", 0, 4, "SlitHelp.xaml.vb")>
-    <InlineData("SpHelp", "SpCanvas", 1, 8, "SpecHelp.2.xaml.vb")>
-    <InlineData("DetectorHelp", "DetectorCanvas", 1, 5, "DetectorHelp.2.xaml.vb")>
-    <InlineData("GratingHelp", "GratingCanvas", 0, 13, "Grating_Help.xaml.vb")>
-    <InlineData("SourceHelp", "SourceCanvas", 1, 0, "SourceHelp.2.xaml.vb")>
+    <InlineData("SpHelp", "SpCanvas", 1, 8, "SpecHelp.Handlers.vb")>
+    <InlineData("DetectorHelp", "DetectorCanvas", 1, 5, "DetectorHelp.xaml.vb")>
+    <InlineData("GratingHelp", "GratingCanvas", 0, 13, "GratingHelp.Handlers.vb")>
+    <InlineData("SourceHelp", "SourceCanvas", 1, 0, "SourceHelp.xaml.vb")>
     Public Sub HelpFileHasEverySectionTheWindowAsksFor(window As String, prefix As String, first As Integer, last As Integer, code As String)
         Dim names As New HashSet(Of String)
         For n = first To last
@@ -167,10 +167,10 @@ Public Class MarkupTests
     ''' </summary>
     <Theory>
     <InlineData("BeamSplitterHelp", "BeamSplitterHelp.xaml.vb")>
-    <InlineData("SpecHelp", "SpecHelp.2.xaml.vb")>
-    <InlineData("DetectorHelp", "DetectorHelp.2.xaml.vb")>
-    <InlineData("GratingHelp", "Grating_Help.xaml.vb")>
-    <InlineData("SourceHelp", "SourceHelp.2.xaml.vb")>
+    <InlineData("SpecHelp", "SpecHelp.Handlers.vb")>
+    <InlineData("DetectorHelp", "DetectorHelp.xaml.vb")>
+    <InlineData("GratingHelp", "GratingHelp.Handlers.vb")>
+    <InlineData("SourceHelp", "SourceHelp.xaml.vb")>
     <InlineData("SlitHelp", "SlitHelp.xaml.vb")>
     Public Sub TreeHeadersMatchTheStagesTheCodeJumpsTo(window As String, code As String)
         Dim text = IO.File.ReadAllText(Path.Combine(Src, code))
@@ -194,15 +194,15 @@ Public Class MarkupTests
     ''' handler, so it moves one stage.
     ''' </summary>
     <Theory>
-    <InlineData("BeamSplitterHelp", "BeamSplitterHelp")>
-    <InlineData("DetectorHelp", "DetectorHelp")>
-    <InlineData("SlitHelp", "SlitHelp")>
-    <InlineData("SourceHelp", "SourceHelp")>
-    <InlineData("GratingHelp", "Grating")>
-    <InlineData("SpecHelp", "SpecHelp")>
-    <InlineData("SolutionHelp", "Solutions")>
-    Public Sub EveryStepShowsOnlyThePageOfItsStage(window As String, code As String)
-        Dim text = String.Concat(Directory.GetFiles(Src, code & "*.vb").Select(Function(f) IO.File.ReadAllText(f)))
+    <InlineData("BeamSplitterHelp")>
+    <InlineData("DetectorHelp")>
+    <InlineData("SlitHelp")>
+    <InlineData("SourceHelp")>
+    <InlineData("GratingHelp")>
+    <InlineData("SpecHelp")>
+    <InlineData("SolutionHelp")>
+    Public Sub EveryStepShowsOnlyThePageOfItsStage(window As String)
+        Dim text = String.Concat(Directory.GetFiles(Src, window & "*.vb").Select(Function(f) IO.File.ReadAllText(f)))
         Assert.True(Regex.Matches(text, "Handles (?:Me|MyBase)\.MouseWheel").Count <= 1)
         Dim stages = Regex.Match(text, "stage\(\)\s*As String = \{([^}]*)\}").Groups(1).Value.Split(","c).Select(Function(s) CDbl(s.Trim())).ToList()
         Dim body = Regex.Match(text, "Sub HelpStages\(\)(.*?)End Sub", RegexOptions.Singleline).Groups(1).Value

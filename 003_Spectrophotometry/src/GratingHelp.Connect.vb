@@ -3,7 +3,8 @@ Imports System.Windows.Controls
 Imports System.Windows.Media.Animation
 Imports System.Windows.Shapes
 Imports System.Windows.Threading
-Imports AnimatedThickness
+Imports AnimControl
+Imports Balloon1
 
 Partial Public Class GratingHelp
     Inherits System.Windows.Window

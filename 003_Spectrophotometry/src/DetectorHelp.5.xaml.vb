@@ -1,4 +1,0 @@
-Partial Public Class DetectorHelp
-    Inherits System.Windows.Window
-
-End Class

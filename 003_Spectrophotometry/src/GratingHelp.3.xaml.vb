@@ -1,4 +1,0 @@
-Partial Public Class GratingHelp
-    Inherits System.Windows.Window
-
-End Class

@@ -1,5 +1,0 @@
-Partial Public Class SpecHelp
-
-    Inherits Window
-
-End Class
