@@ -169,7 +169,7 @@ Public Class BeamSplitterHelp
         Canvas0.Visibility = Windows.Visibility.Hidden
         HelpStages()
     End Sub
-    Private Sub SolutionHelp_MouseWheel(sender As Object, e As MouseWheelEventArgs) Handles Me.MouseWheel
+    Private Sub BeamSplitterHelp_MouseWheel(sender As Object, e As MouseWheelEventArgs) Handles Me.MouseWheel
         ' Only a delta of exactly one notch (±120) moves. The button guards keep stg between 0 and
         ' 3.
         If e.Delta = -120 And Next1.IsEnabled Then stg = stg + 1

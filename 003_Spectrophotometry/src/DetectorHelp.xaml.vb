@@ -251,12 +251,12 @@ Partial Public Class DetectorHelp
         isDragging = False
     End Sub
 
-    Private Sub CloseMonochromatorHelpCanvas1F1_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Input.MouseButtonEventArgs) Handles CloseDetectorHelpCanvas1F1.MouseUp
+    Private Sub CloseDetectorHelpCanvas1F1_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Input.MouseButtonEventArgs) Handles CloseDetectorHelpCanvas1F1.MouseUp
         DetectorHelpCanvas1F1.IsOpen = False
     End Sub
 #End Region
 
-    Private Sub MonochromatorCanvas1Help_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Input.MouseButtonEventArgs) Handles DetectorCanvas1Help.MouseUp, DetectorCanvas2Help.MouseUp, DetectorCanvas3Help.MouseUp, DetectorCanvas4Help.MouseUp, DetectorCanvas5Help.MouseUp
+    Private Sub DetectorCanvas1Help_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Input.MouseButtonEventArgs) Handles DetectorCanvas1Help.MouseUp, DetectorCanvas2Help.MouseUp, DetectorCanvas3Help.MouseUp, DetectorCanvas4Help.MouseUp, DetectorCanvas5Help.MouseUp
         ' The TextBlock name is used as the XML element name, so every help TextBlock must be
         ' named after an element in DetectorHelp.xml.
         Dim s As String = CType(sender, TextBlock).Name

@@ -138,36 +138,36 @@ Partial Public Class GratingHelp
     End Sub
 
     Private Sub Calculate()
-        Dim alpha, d, theta, m As Decimal
-        Dim n, NumLines, NumOrders As Short
+        Dim alpha, incidence, theta, linesPerMm As Decimal
+        Dim n, scaleTop, NumOrders As Short
         Dim ddmax, ddmin, sg As Decimal
         Dim ln As Line
 
         alpha = Val(TextBox2.Text)
         theta = Val(TextBox3.Text)
-        NumLines = 300
-        d = Val(TextBox1.Text)
-        m = Val(TextBox4.Text)
+        scaleTop = 300
+        incidence = Val(TextBox1.Text)
+        linesPerMm = Val(TextBox4.Text)
         NumOrders = Val(TextBox5.Text)
 
-        Dim ddag As Decimal
-        Dim Dg As New TextBlock
+        Dim wavelength As Decimal
+        Dim label As New TextBlock
 
         ' The scales of the last calculation (the only unnamed children) go before new ones are
         ' drawn, and no lines per mm gives no scale.
         For Each old In GratingCanvas13.Children.OfType(Of FrameworkElement)().Where(Function(x) x.Name = "").ToList()
             GratingCanvas13.Children.Remove(old)
         Next
-        If m = 0 Then Exit Sub
+        If linesPerMm = 0 Then Exit Sub
         For n = 1 To NumOrders
 
-            ' This is the grating equation solved for wavelength in nm: (sin of the TextBox1 angle
-            ' + sin of the outgoing angle) / m * 1e6 / n. For example, 30 and 30 degrees with m =
-            ' 1000 give 1000 nm in order 1 and 500 nm in order 2.
-            ddmax = (1 / m * (Math.Sin(d * Math.PI / 180) + Math.Sin(theta * Math.PI / 180)) * 1000000) / n
-            ddmin = (1 / m * (Math.Sin(d * Math.PI / 180) + Math.Sin(alpha * Math.PI / 180)) * 1000000) / n
+            ' This is the grating equation solved for wavelength in nm: (sin of the incidence angle
+            ' + sin of the outgoing angle) / linesPerMm * 1e6 / n. For example, 30 and 30 degrees
+            ' with 1000 lines per mm give 1000 nm in order 1 and 500 nm in order 2.
+            ddmax = (1 / linesPerMm * (Math.Sin(incidence * Math.PI / 180) + Math.Sin(theta * Math.PI / 180)) * 1000000) / n
+            ddmin = (1 / linesPerMm * (Math.Sin(incidence * Math.PI / 180) + Math.Sin(alpha * Math.PI / 180)) * 1000000) / n
 
-            Dim hs As Decimal = Int(ddmax)
+            Dim tickWavelength As Decimal = Int(ddmax)
             If alpha < theta Then
                 sg = 1
             Else : sg = -1
@@ -177,77 +177,77 @@ Partial Public Class GratingHelp
             ' example, 1234.7 floors to 1234 and steps down to 1200 when sg = 1. The walk gives up
             ' after 100 steps.
             For t = 100 To 1 Step -1
-                If hs Mod 50 = 0 Then Exit For
-                hs -= 1 * sg
+                If tickWavelength Mod 50 = 0 Then Exit For
+                tickWavelength -= 1 * sg
             Next t
 
             Dim dd As Decimal
             ' Decimal keeps the 0.01 steps exact, so the whole-degree test below matches exactly
             ' once per degree. sg sets the scan direction, and equal angles give sg = -1.
             For dd = alpha To theta Step 0.01 * sg
-                ddag = (1 / m * (Math.Sin(d * Math.PI / 180) + Math.Sin(dd * Math.PI / 180)) * 1000000) / n
+                wavelength = (1 / linesPerMm * (Math.Sin(incidence * Math.PI / 180) + Math.Sin(dd * Math.PI / 180)) * 1000000) / n
                 If dd = Int(dd) Then
                     ln = New Line()
                     ' Multiplying by n cancels the / n above, so a given angle lands at the same x
                     ' in every order and the orders line up as parallel scales.
-                    ln.X1 = sg * (ddag - ddmin) * n + 20
-                    ln.X2 = sg * (ddag - ddmin) * n + 20
-                    ln.Y1 = NumLines + 5
-                    ln.Y2 = NumLines + 15
+                    ln.X1 = sg * (wavelength - ddmin) * n + 20
+                    ln.X2 = sg * (wavelength - ddmin) * n + 20
+                    ln.Y1 = scaleTop + 5
+                    ln.Y2 = scaleTop + 15
                     ln.Stroke = New System.Windows.Media.SolidColorBrush(System.Windows.Media.Colors.Green)
                     ln.StrokeThickness = 4
                     ' Only the highest order gets the tooltip. It lists the wavelengths of every
                     ' order that leave at this angle. For example, 200 nm in order 3 is listed as
                     ' 600, 300 and 200.
                     If n = TextBox5.Text Then
-                        Dim nsun As Short = 0
+                        Dim order As Short = 0
                         Do
-                            nsun += 1
-                            ln.ToolTip += "n = " & nsun & "   " & (ddag * n / nsun).ToString("###.#") & "nm" & ControlChars.NewLine
-                        Loop While nsun <> n
+                            order += 1
+                            ln.ToolTip += "n = " & order & "   " & (wavelength * n / order).ToString("###.#") & "nm" & ControlChars.NewLine
+                        Loop While order <> n
                         ln.ToolTip += "  Angle = " & dd
                     End If
                     GratingCanvas13.Children.Add(ln)
                 End If
-                If ddag * sg <= hs * sg Then
+                If wavelength * sg <= tickWavelength * sg Then
                     ln = New Line()
-                    ln.X1 = sg * (hs - ddmin) * n + 20
-                    ln.X2 = sg * (hs - ddmin) * n + 20
-                    ln.Y1 = NumLines - 10
-                    ln.Y2 = NumLines
+                    ln.X1 = sg * (tickWavelength - ddmin) * n + 20
+                    ln.X2 = sg * (tickWavelength - ddmin) * n + 20
+                    ln.Y1 = scaleTop - 10
+                    ln.Y2 = scaleTop
                     ln.Stroke = New System.Windows.Media.SolidColorBrush(System.Windows.Media.Colors.Red)
                     GratingCanvas13.Children.Add(ln)
 
-                    Dg = New TextBlock
-                    Dg.Foreground = Brushes.Wheat
-                    Dg.Text = hs.ToString("###.#")
-                    Canvas.SetLeft(Dg, sg * (hs - ddmin) * n + 12)
+                    label = New TextBlock
+                    label.Foreground = Brushes.Wheat
+                    label.Text = tickWavelength.ToString("###.#")
+                    Canvas.SetLeft(label, sg * (tickWavelength - ddmin) * n + 12)
                     ' Each order's labels sit 20 px higher than the previous order's, so the
                     ' scales do not overlap.
-                    Canvas.SetTop(Dg, NumLines - 25 - (n - 1) * 20)
-                    GratingCanvas13.Children.Add(Dg)
+                    Canvas.SetTop(label, scaleTop - 25 - (n - 1) * 20)
+                    GratingCanvas13.Children.Add(label)
 
                     ' The next red tick is 50 nm further along the scan direction.
-                    hs -= 50 * sg
+                    tickWavelength -= 50 * sg
                 End If
             Next dd
         Next n
 
         ln = New Line()
         ln.X1 = 20
-        ln.Y1 = NumLines
+        ln.Y1 = scaleTop
         ' ddmin, ddmax and sg still hold the last order's values, and scaling by NumOrders brings
         ' this to the order-independent span. If NumOrders is below 1, the loop never runs and
         ' this line has zero length.
         ln.X2 = sg * (-ddmin + ddmax) * NumOrders + 20
-        ln.Y2 = NumLines
+        ln.Y2 = scaleTop
         ln.Stroke = New System.Windows.Media.SolidColorBrush(System.Windows.Media.Colors.Red)
         ln.StrokeThickness = 3
         GratingCanvas13.Children.Add(ln)
 
     End Sub
 
-    Private Sub SolutionHelp_MouseWheel(sender As Object, e As MouseWheelEventArgs) Handles Me.MouseWheel
+    Private Sub GratingHelp_MouseWheel(sender As Object, e As MouseWheelEventArgs) Handles Me.MouseWheel
         ' Only whole notches of 120 move the stage, but the current stage is redrawn either way.
         If e.Delta = -120 And [Next].IsEnabled Then stg += 1
         If e.Delta = 120 And Prev.IsEnabled Then stg -= 1
@@ -262,7 +262,7 @@ Partial Public Class GratingHelp
         isDragging = True
     End Sub
 
-    Private Sub DetectorHelpCanvas1F1_MouseMove(sender As Object, e As MouseEventArgs) Handles GratingHelpCanvas1F1.MouseMove
+    Private Sub GratingHelpCanvas1F1_MouseMove(sender As Object, e As MouseEventArgs) Handles GratingHelpCanvas1F1.MouseMove
         If Not isDragging Then Exit Sub
         CurrentPosition = e.GetPosition(g1)
 
@@ -272,13 +272,13 @@ Partial Public Class GratingHelp
         DirectCast(sender, Popup).VerticalOffset = CurrentPosition.Y - MousePosition.Y
     End Sub
 
-    Private Sub DetectorHelpCanvas1F1_MouseUp(sender As Object, e As MouseButtonEventArgs) Handles GratingHelpCanvas1F1.MouseUp
+    Private Sub GratingHelpCanvas1F1_MouseUp(sender As Object, e As MouseButtonEventArgs) Handles GratingHelpCanvas1F1.MouseUp
         Dim w As UIElement = GratingHelpCanvas1F1.Child
         w.ReleaseMouseCapture()
         isDragging = False
     End Sub
 
-    Private Sub CloseMonochromatorHelpCanvas1F1_MouseUp(sender As Object, e As MouseButtonEventArgs) Handles CloseGratingHelpCanvas1F1.MouseUp
+    Private Sub CloseGratingHelpCanvas1F1_MouseUp(sender As Object, e As MouseButtonEventArgs) Handles CloseGratingHelpCanvas1F1.MouseUp
         GratingHelpCanvas1F1.IsOpen = False
     End Sub
 
@@ -305,14 +305,14 @@ Partial Public Class GratingHelp
         sv.Document = flowdoc
         GratHelpGrid1.Children.Add(sv)
 
-        Dim oFPs As New List(Of Paragraph)
+        Dim paragraphList As New List(Of Paragraph)
         ' The relative path is resolved against the current working directory. External resources
         ' are not resolved.
         Dim xmlTextReader1 As New XmlTextReader("GratingHelp.xml")
         xmlTextReader1.XmlResolver = Nothing
         Dim xmlReader1 As XmlReader = xmlTextReader1
         Dim myflowdocument As New FlowDocument
-        Dim numpr As String
+        Dim paragraphCount As String
         Dim n As Short
         Dim col As String
 
@@ -321,36 +321,36 @@ Partial Public Class GratingHelp
                 xmlReader1.ReadToFollowing(nam)
                 ' Attribute 0 of the named element is the number of Paragraph elements that follow
                 ' it.
-                numpr = xmlReader1.GetAttribute(0)
-                For n = 1 To CShort(numpr)
+                paragraphCount = xmlReader1.GetAttribute(0)
+                For n = 1 To CShort(paragraphCount)
                     Dim p As New Paragraph
-                    oFPs.Add(p)
+                    paragraphList.Add(p)
                     xmlReader1.ReadToFollowing("Paragraph")
                     ' Paragraph attributes are read by position: 0 is colour, 1 is weight, 2 is
                     ' alignment and 3 is size. Their order in the XML matters, not their names.
                     col = xmlReader1.GetAttribute(0)
-                    oFPs(n - 1).Foreground = New SolidColorBrush(ColorConverter.ConvertFromString(col))
-                    oFPs(n - 1).TextAlignment = xmlReader1.GetAttribute(2)
-                    oFPs(n - 1).FontSize = xmlReader1.GetAttribute(3)
-                    oFPs(n - 1).FontWeight = New FontWeightConverter().ConvertFromString(xmlReader1.GetAttribute(1))
-                    oFPs(n - 1).Margin = New Thickness(0)
-                    oFPs(n - 1).TextIndent = 3
-                    oFPs(n - 1).LineStackingStrategy = LineStackingStrategy.MaxHeight
-                    oFPs(n - 1).LineHeight = 18
+                    paragraphList(n - 1).Foreground = New SolidColorBrush(ColorConverter.ConvertFromString(col))
+                    paragraphList(n - 1).TextAlignment = xmlReader1.GetAttribute(2)
+                    paragraphList(n - 1).FontSize = xmlReader1.GetAttribute(3)
+                    paragraphList(n - 1).FontWeight = New FontWeightConverter().ConvertFromString(xmlReader1.GetAttribute(1))
+                    paragraphList(n - 1).Margin = New Thickness(0)
+                    paragraphList(n - 1).TextIndent = 3
+                    paragraphList(n - 1).LineStackingStrategy = LineStackingStrategy.MaxHeight
+                    paragraphList(n - 1).LineHeight = 18
                     ' ReadInnerXml returns any nested markup as literal text. Source line breaks
                     ' become spaces so that the FlowDocument reflows the text.
                     Dim s As String = xmlReader1.ReadInnerXml().ToString()
                     s = Replace(s, ControlChars.NewLine, " ")
-                    oFPs(n - 1).Inlines.Add(s)
+                    paragraphList(n - 1).Inlines.Add(s)
                     ' The last paragraph's text is also shown in Ref, and reading stops here.
-                    If n = numpr Then
+                    If n = paragraphCount Then
                         Ref.Text = s
                         s = ""
-                        oFPs(n - 1).Inlines.Add(s)
-                        flowdoc.Blocks.Add(oFPs(n - 1))
+                        paragraphList(n - 1).Inlines.Add(s)
+                        flowdoc.Blocks.Add(paragraphList(n - 1))
                         Exit While
                     Else
-                        flowdoc.Blocks.Add(oFPs(n - 1))
+                        flowdoc.Blocks.Add(paragraphList(n - 1))
                     End If
                 Next n
                 sv.Document = flowdoc

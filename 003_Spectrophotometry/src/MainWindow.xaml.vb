@@ -3,7 +3,7 @@ Imports System.Windows
 Imports System.Windows.Controls
 Imports System.Windows.Input
 Imports System.Windows.Media.Animation
-Imports Cu
+Imports SpectrumCuvette
 Imports sp1
 
 Partial Class MainWindow

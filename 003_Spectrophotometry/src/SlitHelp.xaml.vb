@@ -208,7 +208,7 @@ Public Class SlitHelp
         End If
     End Sub
 
-    Private Sub DetectorHelpCanvas1F1_MouseUp(sender As Object, e As MouseButtonEventArgs) Handles SlitHelpCanvas1F1.MouseUp
+    Private Sub SlitHelpCanvas1F1_MouseUp(sender As Object, e As MouseButtonEventArgs) Handles SlitHelpCanvas1F1.MouseUp
         SlitHelpCanvas1F1.Child.ReleaseMouseCapture()
         isDragging = False
     End Sub

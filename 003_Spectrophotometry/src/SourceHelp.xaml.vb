@@ -408,11 +408,11 @@ Partial Public Class SourceHelp
         isDragging = False
     End Sub
 
-    Private Sub CloseMonochromatorHelpCanvas1F1_MouseUp(ByVal sender As System.Object, ByVal e As MouseButtonEventArgs) Handles CloseSourceHelpCanvas1F1.MouseUp
+    Private Sub CloseSourceHelpCanvas1F1_MouseUp(ByVal sender As System.Object, ByVal e As MouseButtonEventArgs) Handles CloseSourceHelpCanvas1F1.MouseUp
         SourceHelpCanvas1F1.IsOpen = False
     End Sub
 
-    Private Sub MonochromatorCanvas1Help_MouseUp(ByVal sender As System.Object, ByVal e As MouseButtonEventArgs) Handles SourceCanvas1Help.MouseUp, SourceCanvas3Help.MouseUp, SourceCanvas4Help.MouseUp, SourceCanvas5Help.MouseUp, SourceCanvas6Help.MouseUp, SourceCanvas7Help.MouseUp, SourceCanvas8Help.MouseUp, SourceCanvas9Help.MouseUp, SourceCanvas10Help.MouseUp, SourceCanvas11Help.MouseUp
+    Private Sub SourceCanvas1Help_MouseUp(ByVal sender As System.Object, ByVal e As MouseButtonEventArgs) Handles SourceCanvas1Help.MouseUp, SourceCanvas3Help.MouseUp, SourceCanvas4Help.MouseUp, SourceCanvas5Help.MouseUp, SourceCanvas6Help.MouseUp, SourceCanvas7Help.MouseUp, SourceCanvas8Help.MouseUp, SourceCanvas9Help.MouseUp, SourceCanvas10Help.MouseUp, SourceCanvas11Help.MouseUp
 
         Dim helpName = CType(sender, TextBlock).Name
         SelectHelpDoc(helpName)

@@ -532,7 +532,7 @@ Partial Public Class SpecHelp
 
     End Sub
 
-    Private Sub DetectorHelp_MouseWheel(sender As Object, e As MouseWheelEventArgs) Handles Me.MouseWheel
+    Private Sub SpecHelp_MouseWheel(sender As Object, e As MouseWheelEventArgs) Handles Me.MouseWheel
         ' Only whole notches of exactly ±120 move the page, and wheel-down moves forward. Any
         ' other delta leaves stg unchanged, but HelpStages still redraws the page.
         If e.Delta = -120 And Next1.IsEnabled = True Then
