@@ -280,7 +280,6 @@ Partial Public Class DetectorHelp
         ' The relative path is resolved against the current directory. With no resolver, external
         ' entities are not fetched.
         Dim reader As XmlReader = New XmlTextReader("DetectorHelp.xml") With {.XmlResolver = Nothing}
-        Dim f As FlowDocument = New FlowDocument
         While (reader.Read())
             If (reader.NodeType = XmlNodeType.Element) Then
                 ' The help element carries the paragraph count as its first attribute.

@@ -311,7 +311,6 @@ Partial Public Class GratingHelp
         Dim xmlTextReader1 As New XmlTextReader("GratingHelp.xml")
         xmlTextReader1.XmlResolver = Nothing
         Dim xmlReader1 As XmlReader = xmlTextReader1
-        Dim myflowdocument As New FlowDocument
         Dim paragraphCount As String
         Dim n As Short
         Dim col As String

@@ -67,9 +67,8 @@ Partial Class MainWindow
         AddHandler disappearStoryboard.Completed, Sub(clock, args) disappearStoryboard_Completed(sender, args)
 
         Dim y As New DoubleAnimation
-        ' 2600 is the table's width, so the element slides past the right end of the bench before
-        ' it is removed.
-        y.To = 2600
+        ' The element slides past the right end of the table before it is removed.
+        y.To = Table.Width
         y.Duration = TimeSpan.FromSeconds(1)
         Storyboard.SetTarget(y, CType(sender, UIElement))
         ' An attached property path needs the parentheses.
@@ -97,15 +96,13 @@ Partial Class MainWindow
         Dim cdir = Directory.GetCurrentDirectory & "\Components"
         Dim files = Directory.GetFiles(cdir)
         Dim file2 As String
-        Dim newText As String
         For Each file In files
             file2 = Path.GetFileNameWithoutExtension(file)
             ' Only the three data files named here are kept. Every other file in the folder is
             ' renamed to Spectrum.jdx, replacing one renamed before, and emptied.
             If Not (file2 = "KMnO4" Or file2 = "K2Cr2O7" Or file2 = "Reference") Then
                 System.IO.File.Move(file, cdir & "\Spectrum.jdx", True)
-                newText = ""
-                System.IO.File.WriteAllText(cdir & "\Spectrum.jdx", newText)
+                System.IO.File.WriteAllText(cdir & "\Spectrum.jdx", "")
             End If
         Next
     End Sub
@@ -137,13 +134,13 @@ Partial Class MainWindow
     End Sub
 
     Private Sub MainWindow_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Input.MouseButtonEventArgs) Handles Me.MouseDoubleClick
-        Dim SndTyp As String
+        Dim pathName As String
         Dim dialog As SpecHelp
         If TypeOf e.OriginalSource Is Shapes.Path Then
-            SndTyp = TryCast(e.OriginalSource, Shapes.Path).Name
+            pathName = TryCast(e.OriginalSource, Shapes.Path).Name
             ' Only a Path named "Spec" opens help. Handled stops the double-click from routing
             ' further.
-            If SndTyp = "Spec" Then
+            If pathName = "Spec" Then
                 dialog = New SpecHelp
                 dialog.ShowDialog()
                 e.Handled = True
@@ -195,7 +192,6 @@ Partial Class MainWindow
                 If TypeOf i Is spec Then
                     Dim s = CType(i, spec)
                     If c.Component1 = "Reference" And s.SpectrophotometerType = "Double Beam" Then
-                        Dim ctop As Double = Canvas.GetTop(c)
                         ' Hover band for the reference slot: the left edge is 68–72% across the
                         ' instrument, and the bottom is 17–31% of its height above the table. For
                         ' a 400 px wide instrument that is 272–288 px from its left. The lid must
@@ -207,7 +203,6 @@ Partial Class MainWindow
                             Cursor = Cursors.Arrow
                         End If
                     Else
-                        Dim ctop As Double = Canvas.GetTop(c)
                         ' The sample slot band is 73–80% across, with the same height band.
                         If Canvas.GetLeft(c) > Canvas.GetLeft(s) + s.Width * 0.73 And Canvas.GetLeft(c) < Canvas.GetLeft(s) + s.Width * 0.8 And Canvas.GetTop(c) + c.Height > Canvas.GetTop(Table) - 0.31 * s.Height And Canvas.GetTop(c) + c.Height < Canvas.GetTop(Table) - 0.17 * s.Height And s.LidOpen Then
                             Cursor = Cursors.ScrollS
@@ -233,7 +228,6 @@ Partial Class MainWindow
                 If TypeOf i Is spec Then
                     Dim s = CType(i, spec)
                     If c.Component1 = "Reference" And s.SpectrophotometerType = "Double Beam" Then
-                        Dim ctop As Double = Canvas.GetTop(c)
                         ' The drop band (15–29%) is shifted 2% lower than the hover band (17–31%).
                         If Canvas.GetLeft(c) > Canvas.GetLeft(s) + s.Width * 0.68 And Canvas.GetLeft(c) < Canvas.GetLeft(s) + s.Width * 0.72 And Canvas.GetTop(c) + c.Height > Canvas.GetTop(Table) - 0.29 * s.Height And Canvas.GetTop(c) + c.Height < Canvas.GetTop(Table) - 0.15 * s.Height And s.LidOpen Then
                             ' Seats the cuvette's bottom 14% of the instrument's height above the
@@ -248,7 +242,6 @@ Partial Class MainWindow
                             Exit Sub
                         End If
                     Else
-                        Dim ctop As Double = Canvas.GetTop(c)
                         If Canvas.GetLeft(c) > Canvas.GetLeft(s) + s.Width * 0.73 And Canvas.GetLeft(c) < Canvas.GetLeft(s) + s.Width * 0.8 And Canvas.GetTop(c) + c.Height > Canvas.GetTop(Table) - 0.29 * s.Height And Canvas.GetTop(c) + c.Height < Canvas.GetTop(Table) - 0.15 * s.Height And s.LidOpen Then
                             Canvas.SetTop(c, Canvas.GetTop(Table) - c.Height - 0.14 * s.Height)
                             ' The sample seat is 76% across.

@@ -229,24 +229,24 @@ Public Class SlitHelp
     Private Sub SelectHelpDoc(nam As String)
         'выбираем правильный раздел из xml
         If SlitHelpGrid1.Children.Count > 2 Then SlitHelpGrid1.Children.RemoveAt(2)
-        Dim tmp As New FlowDocumentScrollViewer
+        Dim viewer As New FlowDocumentScrollViewer
         Dim d As New FlowDocument
-        tmp.Margin = New Thickness(10)
-        tmp.VerticalAlignment = Windows.VerticalAlignment.Top
-        tmp.VerticalScrollBarVisibility = Controls.ScrollBarVisibility.Auto
+        viewer.Margin = New Thickness(10)
+        viewer.VerticalAlignment = Windows.VerticalAlignment.Top
+        viewer.VerticalScrollBarVisibility = Controls.ScrollBarVisibility.Auto
         d.FontFamily = New FontFamily("Times New Roman")
         d.PagePadding = New Thickness(0)
         d.MinPageWidth = 550
         d.MinPageHeight = 200
-        tmp.Document = d
-        SlitHelpGrid1.Children.Add(tmp)
-        Dim usedPar As New List(Of Paragraph)() 'используются параграфы
+        viewer.Document = d
+        SlitHelpGrid1.Children.Add(viewer)
+        Dim paragraphList As New List(Of Paragraph)() 'используются параграфы
         ' The file name is relative, so it is looked up in the current working directory.
         Dim reader As Xml.XmlTextReader = New Xml.XmlTextReader("SlitHelp.xml")
         reader.XmlResolver = Nothing
 
         Dim s As String
-        Dim PerParamNo As String 'количество параметров
+        Dim paragraphCount As String 'количество параметров
         Dim i As Short 'номер параметра
         While reader.Read()
             If reader.NodeType = Xml.XmlNodeType.Element Then
@@ -254,39 +254,39 @@ Public Class SlitHelp
                 ' Attributes are read by position, not by name. On the section element, 0 is the
                 ' paragraph count; on Paragraph, 0 is colour, 1 weight, 2 alignment and 3 font
                 ' size.
-                PerParamNo = reader.GetAttribute(0) 'количество параметров 
-                For i = 1 To PerParamNo
+                paragraphCount = reader.GetAttribute(0) 'количество параметров 
+                For i = 1 To paragraphCount
                     Dim px As New Paragraph 'параграф
-                    usedPar.Add(px)
+                    paragraphList.Add(px)
                     reader.ReadToFollowing("Paragraph")
                     Dim clrStr As String = reader.GetAttribute(0) 'Цвет строки
-                    usedPar(i - 1).Foreground = New SolidColorBrush(ColorConverter.ConvertFromString(clrStr))
+                    paragraphList(i - 1).Foreground = New SolidColorBrush(ColorConverter.ConvertFromString(clrStr))
                     ' The number maps to WPF TextAlignment: 0 Left, 1 Right, 2 Center, 3 Justify.
-                    usedPar(i - 1).TextAlignment = CInt(reader.GetAttribute(2))
-                    usedPar(i - 1).FontSize = CDbl(reader.GetAttribute(3)) 'Размер
-                    usedPar(i - 1).FontWeight = New FontWeightConverter().ConvertFromString(reader.GetAttribute(1)) 'Жирность
-                    usedPar(i - 1).Margin = New Thickness(0)
-                    usedPar(i - 1).TextIndent = 3
-                    usedPar(i - 1).LineStackingStrategy = LineStackingStrategy.MaxHeight
-                    usedPar(i - 1).LineHeight = 18
+                    paragraphList(i - 1).TextAlignment = CInt(reader.GetAttribute(2))
+                    paragraphList(i - 1).FontSize = CDbl(reader.GetAttribute(3)) 'Размер
+                    paragraphList(i - 1).FontWeight = New FontWeightConverter().ConvertFromString(reader.GetAttribute(1)) 'Жирность
+                    paragraphList(i - 1).Margin = New Thickness(0)
+                    paragraphList(i - 1).TextIndent = 3
+                    paragraphList(i - 1).LineStackingStrategy = LineStackingStrategy.MaxHeight
+                    paragraphList(i - 1).LineHeight = 18
                     s = reader.ReadInnerXml.ToString() 'пишем название строки
                     ' Line breaks inside the XML text become spaces. ReadInnerXml keeps any child
                     ' markup as literal text.
                     s = Replace(s, (vbCrLf), " ") 'убираем не регулярных пробелов
-                    usedPar(i - 1).Inlines.Add(s)
+                    paragraphList(i - 1).Inlines.Add(s)
                     ' After the last paragraph of the section the loop ends, so nothing past
                     ' the section is read, and that paragraph's text is also copied into Ref. With
                     ' a count of 3, the third paragraph ends the read.
-                    If i = CDbl(PerParamNo) Then
+                    If i = CDbl(paragraphCount) Then
                         Ref.Text = s
                         s = ""
-                        usedPar(i - 1).Inlines.Add(s)
-                        d.Blocks.Add(usedPar(i - 1))
+                        paragraphList(i - 1).Inlines.Add(s)
+                        d.Blocks.Add(paragraphList(i - 1))
                         Exit While
                     End If
-                    d.Blocks.Add(usedPar(i - 1))
+                    d.Blocks.Add(paragraphList(i - 1))
                 Next
-                tmp.Document = d
+                viewer.Document = d
             End If
         End While
         reader.Close()

@@ -85,51 +85,51 @@ Partial Public Class SolutionHelp
                 If tvi IsNot Nothing Then
                     tvi.IsSelected = False
                 End If
-                SolutionCanvas0.Visibility = 0
-                SolutionCanvas1.Visibility = 2
+                SolutionCanvas0.Visibility = Windows.Visibility.Visible
+                SolutionCanvas1.Visibility = Windows.Visibility.Collapsed
                 Prev1.IsEnabled = False
                 Next1.IsEnabled = True
             Case 1
-                SolutionCanvas0.Visibility = 2
-                SolutionCanvas1.Visibility = 0
-                SolutionCanvas2.Visibility = 2
+                SolutionCanvas0.Visibility = Windows.Visibility.Collapsed
+                SolutionCanvas1.Visibility = Windows.Visibility.Visible
+                SolutionCanvas2.Visibility = Windows.Visibility.Collapsed
                 Prev1.IsEnabled = True
                 Next1.IsEnabled = True
             Case 2
-                SolutionCanvas1.Visibility = 2
-                SolutionCanvas2.Visibility = 0
-                SolutionCanvas3.Visibility = 2
+                SolutionCanvas1.Visibility = Windows.Visibility.Collapsed
+                SolutionCanvas2.Visibility = Windows.Visibility.Visible
+                SolutionCanvas3.Visibility = Windows.Visibility.Collapsed
                 Prev1.IsEnabled = True
                 Next1.IsEnabled = True
             Case 3
-                SolutionCanvas2.Visibility = 2
-                SolutionCanvas3.Visibility = 0
-                SolutionCanvas4.Visibility = 2
+                SolutionCanvas2.Visibility = Windows.Visibility.Collapsed
+                SolutionCanvas3.Visibility = Windows.Visibility.Visible
+                SolutionCanvas4.Visibility = Windows.Visibility.Collapsed
                 Prev1.IsEnabled = True
                 Next1.IsEnabled = True
             Case 4
-                SolutionCanvas3.Visibility = 2
-                SolutionCanvas4.Visibility = 0
-                SolutionCanvas5.Visibility = 2
+                SolutionCanvas3.Visibility = Windows.Visibility.Collapsed
+                SolutionCanvas4.Visibility = Windows.Visibility.Visible
+                SolutionCanvas5.Visibility = Windows.Visibility.Collapsed
                 Prev1.IsEnabled = True
                 Next1.IsEnabled = True
             Case 5
-                SolutionCanvas4.Visibility = 2
-                SolutionCanvas5.Visibility = 0
-                SolutionCanvas6.Visibility = 2
-                Beam31.Visibility = 0
+                SolutionCanvas4.Visibility = Windows.Visibility.Collapsed
+                SolutionCanvas5.Visibility = Windows.Visibility.Visible
+                SolutionCanvas6.Visibility = Windows.Visibility.Collapsed
+                Beam31.Visibility = Windows.Visibility.Visible
                 Prev1.IsEnabled = True
                 Next1.IsEnabled = True
             Case 6
-                SolutionCanvas5.Visibility = 2
-                SolutionCanvas6.Visibility = 0
-                SolutionCanvas7.Visibility = 2
+                SolutionCanvas5.Visibility = Windows.Visibility.Collapsed
+                SolutionCanvas6.Visibility = Windows.Visibility.Visible
+                SolutionCanvas7.Visibility = Windows.Visibility.Collapsed
                 Prev1.IsEnabled = True
                 Next1.IsEnabled = True
             Case 7
-                SolutionCanvas6.Visibility = 2
-                SolutionCanvas7.Visibility = 0
-                SolutionCanvas8.Visibility = 2
+                SolutionCanvas6.Visibility = Windows.Visibility.Collapsed
+                SolutionCanvas7.Visibility = Windows.Visibility.Visible
+                SolutionCanvas8.Visibility = Windows.Visibility.Collapsed
                 ' This local hides the field beg, so the storyboard set by AnimControl clicks is
                 ' left as it was. bs6 restarts on every entry to page 7.
                 Dim beg As BeginStoryboard
@@ -138,38 +138,38 @@ Partial Public Class SolutionHelp
                 Prev1.IsEnabled = True
                 Next1.IsEnabled = True
             Case 8
-                SolutionCanvas7.Visibility = 2
-                SolutionCanvas8.Visibility = 0
-                SolutionCanvas9.Visibility = 2
+                SolutionCanvas7.Visibility = Windows.Visibility.Collapsed
+                SolutionCanvas8.Visibility = Windows.Visibility.Visible
+                SolutionCanvas9.Visibility = Windows.Visibility.Collapsed
                 Prev1.IsEnabled = True
                 Next1.IsEnabled = True
             Case 9
-                SolutionCanvas8.Visibility = 2
-                SolutionCanvas9.Visibility = 0
-                SolutionCanvas10.Visibility = 2
+                SolutionCanvas8.Visibility = Windows.Visibility.Collapsed
+                SolutionCanvas9.Visibility = Windows.Visibility.Visible
+                SolutionCanvas10.Visibility = Windows.Visibility.Collapsed
                 Prev1.IsEnabled = True
                 Next1.IsEnabled = True
             Case 10
-                SolutionCanvas9.Visibility = 2
-                SolutionCanvas10.Visibility = 0
-                SolutionCanvas11.Visibility = 2
+                SolutionCanvas9.Visibility = Windows.Visibility.Collapsed
+                SolutionCanvas10.Visibility = Windows.Visibility.Visible
+                SolutionCanvas11.Visibility = Windows.Visibility.Collapsed
                 Prev1.IsEnabled = True
                 Next1.IsEnabled = True
             Case 11
-                SolutionCanvas10.Visibility = 2
-                SolutionCanvas11.Visibility = 0
-                SolutionCanvas12.Visibility = 2
+                SolutionCanvas10.Visibility = Windows.Visibility.Collapsed
+                SolutionCanvas11.Visibility = Windows.Visibility.Visible
+                SolutionCanvas12.Visibility = Windows.Visibility.Collapsed
                 Next1.IsEnabled = True
                 Prev1.IsEnabled = True
             Case 12
-                SolutionCanvas11.Visibility = 2
-                SolutionCanvas12.Visibility = 0
-                SolutionCanvas13.Visibility = 2
+                SolutionCanvas11.Visibility = Windows.Visibility.Collapsed
+                SolutionCanvas12.Visibility = Windows.Visibility.Visible
+                SolutionCanvas13.Visibility = Windows.Visibility.Collapsed
                 Next1.IsEnabled = True
                 Prev1.IsEnabled = True
             Case 13
-                SolutionCanvas12.Visibility = 2
-                SolutionCanvas13.Visibility = 0
+                SolutionCanvas12.Visibility = Windows.Visibility.Collapsed
+                SolutionCanvas13.Visibility = Windows.Visibility.Visible
                 Prev1.IsEnabled = True
                 Next1.IsEnabled = False
 
@@ -200,7 +200,7 @@ Partial Public Class SolutionHelp
                 ' Every Canvas directly in MainCanvas needs a name of at least 14 characters for
                 ' Substring.
                 If cha.Name.Substring(0, 14) = "SolutionCanvas" Then
-                    cha.Visibility = 2
+                    cha.Visibility = Windows.Visibility.Collapsed
 
                 End If
             End If
@@ -253,9 +253,9 @@ Partial Public Class SolutionHelp
         ' A tree jump is not a one-step move, so the page it leaves and the menu page are hidden
         ' here rather than by HelpStages.
         For Each page As UIElement In {SolutionCanvas1, SolutionCanvas2, SolutionCanvas3, SolutionCanvas4, SolutionCanvas5, SolutionCanvas6, SolutionCanvas7, SolutionCanvas8, SolutionCanvas9, SolutionCanvas10, SolutionCanvas11, SolutionCanvas12, SolutionCanvas13}
-            page.Visibility = 2
+            page.Visibility = Windows.Visibility.Collapsed
         Next
-        SolutionCanvas0.Visibility = 2
+        SolutionCanvas0.Visibility = Windows.Visibility.Collapsed
         ' Clearing the selection raises SelectedItemChanged again with Nothing, which the guard
         ' above ends.
         item.IsSelected = False
@@ -274,7 +274,7 @@ Partial Public Class SolutionHelp
 
         Call HelpStages()
     End Sub
-#Region "Гомеопатические препараты"
+#Region "Transmittance and absorbance"
     Private Sub txb1_TextChanged(ByVal sender As System.Object, ByVal e As System.Windows.Controls.TextChangedEventArgs) Handles txb1.TextChanged
         ' Only the box being typed in computes; the boxes it fills leave each other alone.
         If txb1.IsFocused = False Then Exit Sub
@@ -314,7 +314,7 @@ Partial Public Class SolutionHelp
         End If
 
         ' An input of 2 gives 0.01 as a fraction and 1 as a percentage.
-        txb1.Text = Convert.ToDouble((10.0 ^ (-(txb3.Text)))).ToString("0.###")
+        txb1.Text = (10.0 ^ (-(txb3.Text))).ToString("0.###")
         txb2.Text = (((10.0 ^ (-Convert.ToDouble(txb3.Text))) * 100)).ToString("#0.#")
     End Sub
 #End Region

@@ -451,7 +451,6 @@ Partial Public Class SourceHelp
         ' against the current working directory.
         xtr = New XmlTextReader("SourceHelp.xml") With {.XmlResolver = Nothing}
 
-        Dim paragraphs As New FlowDocument
 
         While xtr.Read()
 

@@ -374,104 +374,103 @@ Partial Public Class SpecHelp
     End Sub
 
     Private Sub Calculate()
-        Dim lambdaIn As Decimal = 10
-        Dim lambdaFi As Decimal = -35
-        Dim lambdaNum As Decimal = 0
-        Dim lambdaNum2 As Decimal = 0
-        Dim pos As Decimal
-        Dim SpecIntervalY As Short = 400
+        Dim startAngle As Decimal = 10
+        Dim endAngle As Decimal = -35
+        Dim endWavelength As Decimal = 0
+        Dim startWavelength As Decimal = 0
+        Dim direction As Decimal
+        Dim scaleTop As Short = 400
         Dim l1 As Line
-        Dim ganancia As Decimal = 50
-        Dim sep As Decimal = 1000
-        Dim max As Short = 4
-        Dim min As Short
-        Dim tb As TextBlock = New TextBlock
-        For min = 1 To max
+        Dim incidence As Decimal = 50
+        Dim linesPerMm As Decimal = 1000
+        Dim orders As Short = 4
+        Dim order As Short
+        For order = 1 To orders
             ' These are the ends of order n's range. At β = -35 the equation gives 1000·(sin 50° +
             ' sin(-35°)) ≈ 192.47, and at β = 10 it gives ≈ 939.62, each divided by n.
-            lambdaNum = 192.468006 / min
+            endWavelength = 192.468006 / order
 
-            lambdaNum2 = 939.62262 / min
-            Dim int_lambdaNum As Decimal = Int(lambdaNum)
-            Dim dif As Decimal
-            Dim diffraction As Decimal
-            ' lambdaIn is above lambdaFi, so pos is always -1 here. The angle steps downward and
+            startWavelength = 939.62262 / order
+            Dim tickWavelength As Decimal = Int(endWavelength)
+            Dim angle As Decimal
+            Dim wavelength As Decimal
+            ' startAngle is above endAngle, so direction is always -1 here. The angle steps downward and
             ' the tick wavelength steps upward.
-            If lambdaIn < lambdaFi Then
-                pos = 1
+            If startAngle < endAngle Then
+                direction = 1
             Else
-                pos = -1
+                direction = -1
             End If
             Dim Q As Short
             ' Raises the first tick to the next multiple of 50 at or above the range start, giving
             ' up after 100 steps. For example, n = 1 goes from 192 to 200 and n = 3 goes from 64
             ' to 100.
             For Q = 100 To 1 Step -1
-                If (int_lambdaNum Mod 50 = 0) Then
+                If (tickWavelength Mod 50 = 0) Then
                     Exit For
                 Else
-                    int_lambdaNum = int_lambdaNum - 1 * pos
+                    tickWavelength = tickWavelength - 1 * direction
                 End If
             Next
-            For dif = lambdaIn To lambdaFi Step pos * 0.01
-                ' This is the grating equation n·λ = d(sin α + sin β), with d = 1e6 / sep = 1000,
-                ' α = ganancia = 50 degrees and β = dif stepping from 10 down to -35 degrees in
+            For angle = startAngle To endAngle Step direction * 0.01
+                ' This is the grating equation n·λ = d(sin α + sin β), with d = 1e6 / linesPerMm = 1000,
+                ' α = incidence = 50 degrees and β = angle stepping from 10 down to -35 degrees in
                 ' 0.01 steps.
-                diffraction = (1 / sep) * (Math.Sin(ganancia * Math.PI / 180) + Math.Sin(dif * Math.PI / 180)) * (10 ^ 6) / min
+                wavelength = (1 / linesPerMm) * (Math.Sin(incidence * Math.PI / 180) + Math.Sin(angle * Math.PI / 180)) * (10 ^ 6) / order
                 ' A tick is placed while the current wavelength still reaches the tick value, and
                 ' then the tick value moves up by 50. Each order therefore gets ticks from its
                 ' first multiple of 50 up to its top end, e.g. 200 to 900 for n = 1.
-                If diffraction * pos <= int_lambdaNum * pos Then
+                If wavelength * direction <= tickWavelength * direction Then
                     l1 = New Line
-                    ' With pos = -1, x = 60 + 939.62 − n·λ. Ticks with equal n·λ share one x, so
+                    ' With direction = -1, x = 60 + 939.62 − n·λ. Ticks with equal n·λ share one x, so
                     ' the orders line up by angle: 500 nm in order 1 and 250 nm in order 2 both
                     ' sit near x = 499.6.
-                    l1.X1 = pos * (int_lambdaNum - lambdaNum2) * min + 60
-                    l1.X2 = pos * (int_lambdaNum - lambdaNum2) * min + 60
-                    l1.Y1 = SpecIntervalY - 10
-                    l1.Y2 = SpecIntervalY
+                    l1.X1 = direction * (tickWavelength - startWavelength) * order + 60
+                    l1.X2 = direction * (tickWavelength - startWavelength) * order + 60
+                    l1.Y1 = scaleTop - 10
+                    l1.Y2 = scaleTop
                     l1.Stroke = New SolidColorBrush(Colors.Red)
                     SpHelpCanvas1Point1.Children.Add(l1)
-                    Dim wave As TextBlock = New TextBlock
-                    wave.Text = int_lambdaNum.ToString("###.#")
+                    Dim label As TextBlock = New TextBlock
+                    label.Text = tickWavelength.ToString("###.#")
                     ' Labels strictly between 180 and 901 are sky blue below highPass and wheat
                     ' otherwise; all others are red. With highPass = 0, no label counts as below
                     ' it.
-                    If Val(wave.Text) < 901 And Val(wave.Text) > 180 Then
-                        If Val(wave.Text) < highPass Then
-                            wave.Foreground = Brushes.SkyBlue
+                    If Val(label.Text) < 901 And Val(label.Text) > 180 Then
+                        If Val(label.Text) < highPass Then
+                            label.Foreground = Brushes.SkyBlue
                         Else
-                            wave.Foreground = New SolidColorBrush(Colors.Wheat)
+                            label.Foreground = New SolidColorBrush(Colors.Wheat)
                         End If
                     Else
-                        wave.Foreground = New SolidColorBrush(Colors.Red)
+                        label.Foreground = New SolidColorBrush(Colors.Red)
                     End If
-                    Canvas.SetLeft(wave, pos * (int_lambdaNum - lambdaNum2) * min + 52)
+                    Canvas.SetLeft(label, direction * (tickWavelength - startWavelength) * order + 52)
                     ' Each order's labels sit 20 px higher than the previous order's: top = 375 −
                     ' 20(n − 1).
-                    Canvas.SetTop(wave, SpecIntervalY - 25 - (min - 1) * 20)
-                    SpHelpCanvas1Point1.Children.Add(wave)
-                    int_lambdaNum = int_lambdaNum - 50 * pos
+                    Canvas.SetTop(label, scaleTop - 25 - (order - 1) * 20)
+                    SpHelpCanvas1Point1.Children.Add(label)
+                    tickWavelength = tickWavelength - 50 * direction
                 End If
             Next
 
         Next
         Dim l As Line = New Line
         l.X1 = 90
-        l.Y1 = SpecIntervalY
-        l.X2 = pos * (-lambdaNum2 + lambdaNum) * max + 60
-        l.Y2 = SpecIntervalY
+        l.Y1 = scaleTop
+        l.X2 = direction * (-startWavelength + endWavelength) * orders + 60
+        l.Y2 = scaleTop
         l.Stroke = New SolidColorBrush(Colors.Red)
         l.StrokeThickness = 3
         SpHelpCanvas1Point1.Children.Add(l)
 
-        For min = 1 To 4
+        For order = 1 To orders
             Dim t As TextBlock = New TextBlock
-            t.Text = "n = " & min
+            t.Text = "n = " & order
             t.Foreground = New SolidColorBrush(Colors.Wheat)
             Canvas.SetLeft(t, 40)
             ' 394 − 20n puts each "n = " label on the same row as order n's wavelength labels.
-            Canvas.SetTop(t, SpecIntervalY - 6 - min * 20)
+            Canvas.SetTop(t, scaleTop - 6 - order * 20)
             SpHelpCanvas1Point1.Children.Add(t)
         Next
 

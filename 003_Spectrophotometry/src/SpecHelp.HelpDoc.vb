@@ -28,8 +28,6 @@ Partial Public Class SpecHelp
         ' The relative path is resolved against the current working directory, not the
         ' executable's folder.
         myreader = New System.Xml.XmlTextReader("SpHelp.xml")
-        Dim flowdoc1 As FlowDocument
-        flowdoc1 = New FlowDocument
         Dim counter As Short
         Dim pcount As String
         While myreader.Read
@@ -55,9 +53,7 @@ Partial Public Class SpecHelp
                     ' must be numeric, e.g. 2 for Center; a name like "Center" fails.
                     parlist(counter - 1).TextAlignment = myreader.GetAttribute(2)
                     parlist(counter - 1).FontSize = myreader.GetAttribute(3)
-                    Dim but As System.Windows.FontWeight
-                    but = New System.Windows.FontWeightConverter().ConvertFromString(myreader.GetAttribute(1))
-                    parlist(counter - 1).FontWeight = but
+                    parlist(counter - 1).FontWeight = New System.Windows.FontWeightConverter().ConvertFromString(myreader.GetAttribute(1))
                     parlist(counter - 1).Margin = New Thickness(0)
                     parlist(counter - 1).TextIndent = 3
                     parlist(counter - 1).LineStackingStrategy = LineStackingStrategy.MaxHeight

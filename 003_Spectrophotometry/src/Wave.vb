@@ -147,7 +147,6 @@ Public Class Wave
         Dim Px2 As Double = PX1 / K + L
         Dim Py2 As Double = Py1 / K + L
 
-        Dim Dx As Double = (Px2 + Py2) / 2
 
         ' A x + B y = C is that boundary, with A = 200 and B = -200 / K.
         Dim A As Double = Py1 - PX1
@@ -235,7 +234,6 @@ Public Class Wave
 
         Dim tfGroup As TransformGroup = New TransformGroup()
         Dim RotateT As RotateTransform = New RotateTransform()
-        Dim TranslateT As TranslateTransform = New TranslateTransform()
         Dim ScaleT As ScaleTransform = New ScaleTransform()
 
 
@@ -272,7 +270,6 @@ Public Class Wave
         Dim Px2 As Double = PX1 / K + L
         Dim Py2 As Double = Py1 / K + L
 
-        Dim Dx As Double = (Px2 + Py2) / 2
 
         Dim A As Double = Py1 - PX1
         Dim B As Double = Px2 - Py2
@@ -343,7 +340,6 @@ Public Class Wave
 
         Dim tfGroup As TransformGroup = New TransformGroup()
         Dim RotateT As RotateTransform = New RotateTransform()
-        Dim TranslateT As TranslateTransform = New TranslateTransform()
         Dim ScaleT As ScaleTransform = New ScaleTransform()
 
 
