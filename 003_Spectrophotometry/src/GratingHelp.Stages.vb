@@ -16,7 +16,7 @@ Imports System.Windows.Threading
 Partial Public Class GratingHelp
     Inherits Window
 
-#Region "Method"
+#Region "Help stages"
     ''' <summary>
     ''' Shows the canvas for the current stage and sets the Prev and Next buttons to match. Each
     ''' case hides only the canvases of the two neighbouring stages, so stage changes are expected
