@@ -133,20 +133,19 @@ Partial Public Class CuvetteControl
 
         ' Items are ComboBoxItems and no SelectedValuePath is set, so SelectedValue is the item
         ' itself, and its Content is the colour name.
-        Dim colorname As ComboBoxItem = CType(combo.SelectedValue, ComboBoxItem)
-        If Not colorname Is Nothing Then
-            SolutionColor = (CType(colorname.Content, String))
+        Dim colorItem As ComboBoxItem = CType(combo.SelectedValue, ComboBoxItem)
+        If Not colorItem Is Nothing Then
+            SolutionColor = (CType(colorItem.Content, String))
         End If
     End Sub
     Dim num As Integer
-    Dim xx As Double
-    Dim yy As Double
+    Dim dragLeft As Double
+    Dim dragTop As Double
     Dim files As String()
     Dim isDragging As Boolean
     Public Sub New()
         InitializeComponent()
-        Dim path1 As String = "Components"
-        files = Directory.GetFiles(path1)
+        files = Directory.GetFiles("Components")
         For Each file In files
             Dim s As String = Path.GetFileNameWithoutExtension(file)
             Dim tb As TextBlock = New TextBlock()
@@ -196,8 +195,8 @@ Partial Public Class CuvetteControl
         If CuvetteProp.IsOpen = True Then Exit Sub
 
         isDragging = True
-        xx = Canvas.GetLeft(Me)
-        yy = Canvas.GetTop(Me)
+        dragLeft = Canvas.GetLeft(Me)
+        dragTop = Canvas.GetTop(Me)
 
         Me.MousePosition = e.GetPosition(sender)
 
@@ -211,16 +210,16 @@ Partial Public Class CuvetteControl
         If isDragging = True Then
             Me.CurrentPosition = e.GetPosition(grid1)
 
-            xx = xx + CurrentPosition.X - MousePosition.X
-            yy = yy + CurrentPosition.Y - MousePosition.Y
+            dragLeft = dragLeft + CurrentPosition.X - MousePosition.X
+            dragTop = dragTop + CurrentPosition.Y - MousePosition.Y
 
             ' Only the horizontal offset is clamped, to 0..1900; the vertical offset is not
             ' limited.
-            If xx > 1900 Then xx = 1900
-            If xx < 0 Then xx = 0
+            If dragLeft > 1900 Then dragLeft = 1900
+            If dragLeft < 0 Then dragLeft = 0
 
-            Canvas.SetLeft(sender, xx)
-            Canvas.SetTop(sender, yy)
+            Canvas.SetLeft(sender, dragLeft)
+            Canvas.SetTop(sender, dragTop)
         End If
     End Sub
     Private Sub Cuvette_MouseRightButtonUp(sender As System.Object, e As System.Windows.Input.MouseButtonEventArgs) Handles Me.MouseRightButtonUp
@@ -251,8 +250,7 @@ Partial Public Class CuvetteControl
         Dim text As String = File.ReadAllText(fileName)
         File.WriteAllText(Directory.GetCurrentDirectory() + "\Components\" + Path.GetFileName(fileName), text)
         compCombobox.Items.Clear()
-        Dim path1 As String = "Components"
-        files = Directory.GetFiles(path1)
+        files = Directory.GetFiles("Components")
         Dim index As Integer
         For Each file In files
 
@@ -314,20 +312,15 @@ Partial Public Class CuvetteControl
         ' MainCulture must be a valid culture name before any text changes, or GetCultureInfo
         ' throws.
         Thread.CurrentThread.CurrentCulture = CultureInfo.GetCultureInfo(MainCulture)
-        Dim TC As TextChange = e.Changes.ElementAt(0)
-        Dim addedtext As Integer = TC.AddedLength
-        Dim positionofaddedtextfrombeginning As Integer = TC.Offset
-
-        Dim addedtxt As String
-        addedtxt = molarityTextbox.Text.Substring(positionofaddedtextfrombeginning, addedtext)
+        Dim change As TextChange = e.Changes.ElementAt(0)
+        Dim addedLength As Integer = change.AddedLength
+        Dim addedOffset As Integer = change.Offset
 
         ' When the whole text is no longer numeric, only the just-inserted span is removed and the
         ' caret is put back where the insertion began.
         If Not IsNumeric(molarityTextbox.Text) Then
-            Dim removeStar As String
-            removeStar = molarityTextbox.Text.Remove(positionofaddedtextfrombeginning, addedtext)
-            molarityTextbox.Text = removeStar
-            Me.molarityTextbox.SelectionStart = positionofaddedtextfrombeginning
+            molarityTextbox.Text = molarityTextbox.Text.Remove(addedOffset, addedLength)
+            Me.molarityTextbox.SelectionStart = addedOffset
         End If
         Dim d As Double
         Dim hasNumber As Boolean = IsNumeric(Me.molarityTextbox.Text)
