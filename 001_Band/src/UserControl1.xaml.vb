@@ -8,7 +8,7 @@ Partial Public Class UserControl1
     Dim lines As Path = New Path
     Dim CenterLine As Path = New Path
     Dim txb As TextBlock = New TextBlock
-    Dim b As Path = New Path
+    Dim bandPath As Path = New Path
     Dim _fillColor As Brush
     Dim _LimitLines As Double
     Dim _lineColor As Brush
@@ -21,7 +21,7 @@ Partial Public Class UserControl1
         End Get
         Set(ByVal value As Brush)
             _fillColor = value
-            b.Fill = _fillColor
+            bandPath.Fill = _fillColor
         End Set
     End Property
 
@@ -43,7 +43,7 @@ Partial Public Class UserControl1
         End Get
         Set(ByVal value As Brush)
             _lineColor = value
-            b.Stroke = _lineColor
+            bandPath.Stroke = _lineColor
         End Set
     End Property
 
@@ -84,9 +84,9 @@ Partial Public Class UserControl1
         txb.FontSize = 20
         txb.Foreground = Brushes.Silver
 
-        b.StrokeThickness = 3
-        b.Stroke = _lineColor
-        b.Fill = _fillColor
+        bandPath.StrokeThickness = 3
+        bandPath.Stroke = _lineColor
+        bandPath.Fill = _fillColor
 
         Dim p = New PathGeometry()
         Dim pf = New PathFigure()
@@ -128,11 +128,11 @@ Partial Public Class UserControl1
 
 
         p.Figures.Add(pf)
-        b.Data = p
+        bandPath.Data = p
 
-        b.ClipToBounds = True
+        bandPath.ClipToBounds = True
         ' The band is added first so it sits beneath the limit lines and caption.
-        can1.Children.Add(b)
+        can1.Children.Add(bandPath)
         If _LimitLines > 0 Then DrawLimitLines()
 
         ' The caption is added last to draw above lines drawn at load; lines redrawn afterwards go
@@ -148,7 +148,7 @@ Partial Public Class UserControl1
 
         lines.Stroke = Brushes.White
         lines.StrokeThickness = 1
-        Dim gg = New GeometryGroup
+        Dim limitGeometry = New GeometryGroup
         Dim line1 As LineGeometry = New LineGeometry
         Dim line2 As LineGeometry = New LineGeometry
         line1.StartPoint = New Point(5, 20)
@@ -160,29 +160,29 @@ Partial Public Class UserControl1
 
         Select Case LCase(_ShowLimitLines)
             Case "left"
-                gg.Children.Add(line1)
+                limitGeometry.Children.Add(line1)
             Case "right"
-                gg.Children.Add(line2)
+                limitGeometry.Children.Add(line2)
             ' Any other value, including an unset one, draws both lines.
             Case Else
-                gg.Children.Add(line1)
-                gg.Children.Add(line2)
+                limitGeometry.Children.Add(line1)
+                limitGeometry.Children.Add(line2)
         End Select
 
-        lines.Data = gg
+        lines.Data = limitGeometry
         can1.Children.Add(lines)
 
 
         CenterLine.Stroke = Brushes.White
         CenterLine.StrokeThickness = 2
-        Dim line4 = New LineGeometry
+        Dim midLine = New LineGeometry
         ' The band spans x 5 to Width, so its midpoint is Width/2 + 2.5; Width 100 gives x 52.5.
-        line4.StartPoint = New Point(Me.Width / 2 + 2.5, 15)
-        line4.EndPoint = New Point(Me.Width / 2 + 2.5, _LimitLines)
+        midLine.StartPoint = New Point(Me.Width / 2 + 2.5, 15)
+        midLine.EndPoint = New Point(Me.Width / 2 + 2.5, _LimitLines)
         ' Dash and gap lengths scale with StrokeThickness 2, giving 12-unit dashes and 12-unit
         ' gaps.
         CenterLine.StrokeDashArray = New DoubleCollection From {6, 6}
-        CenterLine.Data = line4
+        CenterLine.Data = midLine
         can1.Children.Add(CenterLine)
 
 
