@@ -24,7 +24,7 @@ Partial Public Class Integral
         End Get
         Set(ByVal value As String)
             _BottomLimit = value
-            LowLi.Text = value
+            LowLim.Text = value
         End Set
     End Property
     Private _fx As String
@@ -49,7 +49,7 @@ Partial Public Class Integral
         End Get
         Set(ByVal value As Brush)
             _IntegralColor = value
-            LowLi.Foreground = value
+            LowLim.Foreground = value
             UpLim.Foreground = value
             Integ.Stroke = value
             fdx.Foreground = value

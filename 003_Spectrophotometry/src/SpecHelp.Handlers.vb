@@ -83,11 +83,11 @@ Partial Public Class SpecHelp
     End Sub
 
     Private Sub MainWindow_Loaded(sender As Object, e As RoutedEventArgs) Handles Me.Loaded
-        Dim g1Width As Double = 300
-        Dim g1Height As Double = 449
-        Dim ExitSlitHeight As Double = 15
-        Dim ExitSlitWidth As Double = 200
-        Dim sg1 = New PathGeometry
+        Dim gratingLeft As Double = 300
+        Dim gratingTop As Double = 449
+        Dim gratingHeight As Double = 15
+        Dim gratingWidth As Double = 200
+        Dim gratingGeometry = New PathGeometry
         Dim p As PathFigure = New PathFigure
         Dim gray As System.Windows.Media.Brush = New SolidColorBrush(Colors.Gray)
         Dim LineColor As System.Windows.Media.Color = Colors.Gray
@@ -108,22 +108,22 @@ Partial Public Class SpecHelp
         ' each 10 wide and 5 high, drawn right to left. Tooth j peaks at x = 498 − 10j, the last
         ' tooth ends at x = 300, and IsClosed joins the figure back to the start.
         With p
-            .StartPoint = New Point(g1Width, g1Height)
+            .StartPoint = New Point(gratingLeft, gratingTop)
             .IsClosed = True
-            .Segments.Add(New LineSegment(New Point(g1Width, g1Height + ExitSlitHeight), True))
-            .Segments.Add(New LineSegment(New Point(ExitSlitWidth + g1Width, g1Height + ExitSlitHeight), True))
-            .Segments.Add(New LineSegment(New Point(g1Width + ExitSlitWidth, g1Height), True))
+            .Segments.Add(New LineSegment(New Point(gratingLeft, gratingTop + gratingHeight), True))
+            .Segments.Add(New LineSegment(New Point(gratingWidth + gratingLeft, gratingTop + gratingHeight), True))
+            .Segments.Add(New LineSegment(New Point(gratingLeft + gratingWidth, gratingTop), True))
             For j = 0 To 19
                 .Segments.Add(New LineSegment( _
-                    New Point(g1Width + ExitSlitWidth - 2.0 - (10 * j), g1Height - 5), True))
+                    New Point(gratingLeft + gratingWidth - 2.0 - (10 * j), gratingTop - 5), True))
                 .Segments.Add(New LineSegment( _
-                    New Point(g1Width + ExitSlitWidth - ((j + 1) * 10), g1Height), True))
+                    New Point(gratingLeft + gratingWidth - ((j + 1) * 10), gratingTop), True))
             Next
         End With
         ' Both grating paths share this one geometry. Only GratingPath gets mouse handlers here.
-        sg1.Figures.Add(p)
-        GratingPath6.Data = sg1
-        GratingPath.Data = sg1
+        gratingGeometry.Figures.Add(p)
+        GratingPath6.Data = gratingGeometry
+        GratingPath.Data = gratingGeometry
 
         AddHandler GratingPath.MouseDown, AddressOf GratingPath_MouseDown
         AddHandler GratingPath.MouseEnter, AddressOf GratingPath_MouseEnter
